@@ -1,0 +1,56 @@
+Partial Class Enhanced
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TreeView1 As System.Windows.Forms.TreeView
+    Friend WithEvents CustomProgressbar1 As OPENXCOM_Trainer.UI.CustomProgressbar
+    Friend WithEvents TabControlBasisAuflistung As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage_general As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_Soldiers As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_crafts As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_Research As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_productions As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_transfers As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_items As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage_buildings As System.Windows.Forms.TabPage
+    Friend WithEvents Label_funds As System.Windows.Forms.Label
+    Friend WithEvents PictureBox_Soldier As System.Windows.Forms.PictureBox
+    Friend WithEvents Label_DifficultyLevel As System.Windows.Forms.Label
+    Friend WithEvents CheckBox_General_Option_IronMan As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_Ironman As System.Windows.Forms.Label
+    Friend WithEvents DataGrid_general As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents Label_Savegame As System.Windows.Forms.Label
+    Friend WithEvents CustomUpDownGeneralLevelSelect As OPENXCOM_Trainer.CustomUpDown
+    Friend WithEvents CustomUpDownGeneralMoney As OPENXCOM_Trainer.CustomUpDown
+    Friend WithEvents CheckBox_General_Option_SetWarning As System.Windows.Forms.CheckBox
+    Friend WithEvents Label_SetWarning As System.Windows.Forms.Label
+    Friend WithEvents LabelSoldierName As System.Windows.Forms.Label
+    Friend WithEvents TextBoxSoldierName As System.Windows.Forms.TextBox
+    Friend WithEvents LabelSoldierRang As System.Windows.Forms.Label
+    Friend WithEvents GroupBox_Modifications As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox_Info As System.Windows.Forms.PictureBox
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents TS_Menu As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents TS_Save As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TS_SaveAs As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TS_Quit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TS_Help As System.Windows.Forms.ToolStripDropDownButton
+    Friend WithEvents TS_Changelog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TS_About As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TS_Undo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents LabelSoldierGender As System.Windows.Forms.Label
+    Friend WithEvents ComboBox_SoldierGender As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBox_SoldierRang As System.Windows.Forms.ComboBox
+    Friend WithEvents ComboBoxSoldierLook As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelSoldierLook As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxSoldierArmor As System.Windows.Forms.ComboBox
+    Friend WithEvents LabelSoldierArmor As System.Windows.Forms.Label
+    Friend WithEvents CustomUpDownSoldierPsionischeFähigkeiten As OPENXCOM_Trainer.CustomUpDown
+    Friend WithEvents CustomUpDownSoldierPsionischeStärke As OPENXCOM_Trainer.CustomUpDown
+    Friend WithEvents CustomUpDownSoldierStärke As OPENXCOM_Trainer.CustomUpDown
+    Friend WithEvents CustomUpDownSoldierNahkampfgenauigkeit As OPENXCOM_Trainer.CustomUpDown
+    Friend WithEvents CustomUpDownSoldierWurfgenauigkeit As OPENXCOM_Trainer.CustomUpDown
+    Friend WithEvents CustomUpDownSoldierSchussgenauigkeit As OPENXCOM_Trainer.CustomUpDown
+    Friend WithEvents CustomUpDownSoldierReaktion As OPENXCOM_Trainer.CustomUpDown
+    Friend WithEvents CustomUpDownSoldierMut As OPENXCOM_Trainer.CustomUpDown
+End Class
