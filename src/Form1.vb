@@ -1,3 +1,5 @@
+Imports System.IO
+
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
@@ -11,6 +13,39 @@ Partial Public Class Form1
     Public Spielstand As Klasse_Spielstand
 
 #Region "General"
+
+    ''' <summary>
+    ''' The start of a savegame line up to and including its first ": ", indentation and list
+    ''' dash kept: "      - rank: 3" gives "      - rank: ".
+    ''' </summary>
+    Function ZeilenKategorieErmitteln(ByVal Zeile As String) As String
+        Return Zeile.Substring(0, Zeile.IndexOf(": ") + 2)
+    End Function
+
+    Function WertManipulieren(ByVal Kategorie As String, ByVal Wert As String) As String
+        Return Kategorie & Wert
+    End Function
+
+    Sub Case_else_meldung(ByVal Text As String)
+        If My.Settings.SupressMessageBoxes = False Then
+            MessageBox.Show(Sprache.InformDev & vbNewLine & Text, Sprache.UnexpectedError, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Appends a new base to Spielstand and Enhanced.SpielstandEnhanced at the same index; the
+    ''' first base fills the empty slot 0.
+    ''' </summary>
+    Private Sub Neue_Basis_instanzieren()
+        Dim _i As Integer = Spielstand.basis.Length - 1
+        If Spielstand.basis(_i) IsNot Nothing Then
+            ReDim Preserve Spielstand.basis(_i + 1)
+            ReDim Preserve Enhanced.SpielstandEnhanced.basis(_i + 1)
+            _i += 1
+        End If
+        Spielstand.basis(_i) = New Klasse_Spielstand.Klasse_Basis
+        Enhanced.SpielstandEnhanced.basis(_i) = New Klasse_Spielstand.Klasse_Basis
+    End Sub
 
     ''' <summary>
     ''' Adds one blank entry of the given category to the last base, in both Spielstand and
@@ -268,6 +303,278 @@ Partial Public Class Form1
         End If
 
         Return False
+    End Function
+
+#End Region
+
+#Region "Start"
+
+    ''' <summary>
+    ''' Every ruleset entry of both game versions; read from the game folder at the start and
+    ''' after the Settings window closes.
+    ''' </summary>
+    Public Rulesets() As Klasse_Ruleset = New Klasse_Ruleset() {}
+
+    Public ReadOnly Property Programmversion As String
+        Get
+            Return "Version " & My.Application.Info.Version.ToString(3)
+        End Get
+    End Property
+
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Sprache = New Klasse_GuiLanguage
+        Spielstand = New Klasse_Spielstand
+        ReDim str_months(12)
+        txtbx_DateiinhaltOriginal = New TextBox
+        Dateiinhalt_Savefile_original = New List(Of String)
+
+        Splash.Show()
+        Splash.Label_Status.Text = Sprache.Initializing
+        Splash.Refresh()
+
+        If Splash.CreateLanguageFile = False Then End
+
+        Datagrid_rowcount_setzen()
+        If Splash.File_Exists("GUILANGUAGE", My.Settings.Gui_Language) = False Then
+            Sel_Lang.ShowDialog()
+        Else
+            Splash.GUISpracheEinlesen()
+            SpracheAnwenden()
+        End If
+
+        ' Settings insists on the path and both game languages before it lets itself be closed.
+        If Splash.File_Exists("OPENXCOMPATH", "") = False OrElse My.Settings.Game_Language_XCOM1 = "" OrElse My.Settings.Game_Language_XCOM2 = "" Then
+            Settings.ShowDialog()
+        End If
+
+        Splash.Label_Status.Text = Sprache.ProcessingRulesets
+        Splash.Refresh()
+        Rulesets_einlesen()
+
+        Settings.IconsSetzen()
+        PlayMusic()
+        Splash.Close()
+        TS_ReOpen.Enabled = File.Exists(My.Settings.Path_Savefile)
+    End Sub
+
+    ''' <summary>
+    ''' Reads the .rul files of standard/xcom1 and standard/xcom2 beside openxcom.exe, line by line
+    ''' like the savegame, into one Klasse_Ruleset per entry of the sections used here.
+    ''' </summary>
+    Sub Rulesets_einlesen()
+        Dim Liste As New List(Of Klasse_Ruleset)
+        Dim Spielordner As String = Path.GetDirectoryName(My.Settings.Path_OpenXCom)
+
+        For Version As Integer = 1 To 2
+            Dim Ordner As String = Path.Combine(Spielordner, "standard", "xcom" & Version)
+            Dim Dateien() As String = New String() {}
+            If Directory.Exists(Ordner) Then Dateien = Directory.GetFiles(Ordner, "*.rul")
+            If Dateien.Length = 0 Then
+                MessageBox.Show(Sprache.MissingRuleset, Sprache.CaptionInformation, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            End If
+
+            For Each Datei As String In Dateien
+                Dim Kategorie As String = String.Empty
+                Dim Eintrag As Klasse_Ruleset = Nothing
+
+                For Each Zeile As String In File.ReadAllLines(Datei)
+                    Dim Wert As String = String.Empty
+                    If Zeile.Contains(": ") Then Wert = Zeile.Substring(Zeile.IndexOf(": ") + 2)
+
+                    Select Case True
+                        Case Not Zeile.StartsWith(" ") AndAlso Zeile.EndsWith(":")
+                            Kategorie = Zeile.Substring(0, Zeile.Length - 1)
+                            Eintrag = Nothing
+                        Case Zeile.StartsWith("  - type: ") AndAlso (Kategorie = "craftWeapons" Or Kategorie = "crafts" Or Kategorie = "armors" Or Kategorie = "facilities"),
+                             Zeile.StartsWith("  - name: ") AndAlso Kategorie = "manufacture"
+                            Eintrag = New Klasse_Ruleset With {.Kategorie = Kategorie, .Name = Wert, .XCOM_Version = Version}
+                            Liste.Add(Eintrag)
+                        Case Eintrag Is Nothing
+                        Case Zeile.StartsWith("    ammoMax: ") AndAlso Kategorie = "craftWeapons",
+                             Zeile.StartsWith("    fuelMax: ") AndAlso Kategorie = "crafts",
+                             Zeile.StartsWith("    time: ") AndAlso Kategorie = "manufacture"
+                            Eintrag.Value = CInt(Wert)
+                        Case Zeile.StartsWith("    space: ") AndAlso Kategorie = "manufacture"
+                            Eintrag.Space = CInt(Wert)
+                        Case Zeile.StartsWith("    personnel: ") AndAlso Kategorie = "facilities"
+                            Eintrag.Personnel = CInt(Wert)
+                        Case Zeile.StartsWith("    workshops: ") AndAlso Kategorie = "facilities"
+                            Eintrag.Workshops = CInt(Wert)
+                        Case Zeile.StartsWith("    labs: ") AndAlso Kategorie = "facilities"
+                            Eintrag.Labs = CInt(Wert)
+                    End Select
+                Next
+            Next
+        Next
+
+        Rulesets = Liste.ToArray
+    End Sub
+
+    Sub PlayMusic()
+        If My.Settings.PlayMusic Then
+            My.Computer.Audio.Play(My.Resources.Sound, AudioPlayMode.BackgroundLoop)
+        Else
+            My.Computer.Audio.Stop()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Asks for openxcom.exe and takes the game's language folders from its folder.
+    ''' </summary>
+    Sub Pfade_setzen_manuell()
+        Dim Datei As String = My.Settings.Path_OpenXCom
+        OpenFileDialog1.Title = Sprache.CaptionOpenXCOMexe
+        If Open_File_Dialog("openxcom.exe|openxcom.exe", Datei) Then
+            My.Settings.Path_OpenXCom = Datei
+            Dim Spielordner As String = Path.GetDirectoryName(Datei)
+            My.Settings.Path_GameLanguage_XCOM1 = Path.Combine(Spielordner, "standard", "xcom1", "Language")
+            My.Settings.Path_GameLanguage_XCOM2 = Path.Combine(Spielordner, "standard", "xcom2", "Language")
+            My.Settings.Path_GameLanguage_Settings = Path.Combine(Spielordner, "common", "Language")
+            PFADE_ANZEIGEN()
+        End If
+        OpenFileDialog1.Title = String.Empty
+    End Sub
+
+#End Region
+
+#Region "Menu"
+
+    ''' <summary>
+    ''' Reads Path_Savefile afresh into Spielstand and the Enhanced copy and enables what needs a
+    ''' read savegame. Open, Reopen and Undo all run through here.
+    ''' </summary>
+    Friend Sub Savefile_laden()
+        Label_Ausblenden.Text = Sprache.ProcessingSaveFile
+        Panel_Ausblenden.Visible = True
+        Panel_Ausblenden.BringToFront()
+        Panel_Ausblenden.Refresh()
+
+        Spielstand = New Klasse_Spielstand
+        Enhanced.SpielstandEnhanced = New Klasse_Spielstand
+        Dateiinhalt_Savefile_original.Clear()
+        Enhanced.DateiinhaltSavefileEditedEnhanced.Clear()
+
+        Savefile_eingelesen = SAVEFILE_EINLESEN() AndAlso GameLanguage_einlesen()
+        Basisraum_setzen()
+        SpracheNachLadenAnwenden()
+        INFOS_SPIELSTAND_ANZEIGEN()
+
+        TS_Save.Enabled = Savefile_eingelesen
+        TS_SaveAs.Enabled = Savefile_eingelesen
+        TS_Undo.Enabled = Savefile_eingelesen
+        TS_EnhancedMode.Enabled = Savefile_eingelesen
+        Button_cheaten.Enabled = Savefile_eingelesen
+        Enhanced.TS_Save.Enabled = Savefile_eingelesen
+        Enhanced.TS_SaveAs.Enabled = Savefile_eingelesen
+        CheckBox_Option_HealBleeding.Enabled = Savefile_eingelesen AndAlso Spielstand.Battlescape
+        CheckBox_Option_KillAllAliens.Enabled = CheckBox_Option_HealBleeding.Enabled
+        CheckBox_Option_ShowAllAliens.Enabled = CheckBox_Option_HealBleeding.Enabled
+        TS_ReOpen.Enabled = File.Exists(My.Settings.Path_Savefile)
+
+        Panel_Ausblenden.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Living and workshop space of every base: the personnel and workshops of its finished
+    ''' facilities, as the rulesets of the save's version give them.
+    ''' </summary>
+    Private Sub Basisraum_setzen()
+        For Each Stand As Klasse_Spielstand In {Spielstand, Enhanced.SpielstandEnhanced}
+            For Each Basis As Klasse_Spielstand.Klasse_Basis In Stand.basis
+                If Basis Is Nothing Then Continue For
+                Basis.Wohnraum = 0
+                Basis.Werkstattraum = 0
+                For Each Gebäude As Klasse_Spielstand.Klasse_Basis.Klasse_Basis_Gebäude In Basis.Gebäude
+                    If Gebäude Is Nothing OrElse Gebäude.Buildtime <> 0 Then Continue For
+                    For Each Regel As Klasse_Ruleset In Rulesets
+                        If Regel.Kategorie = "facilities" AndAlso Regel.Name = Gebäude.Type AndAlso Regel.XCOM_Version = Stand.int_XCOM1_Version Then
+                            Basis.Wohnraum += Regel.Personnel
+                            Basis.Werkstattraum += Regel.Workshops
+                            Exit For
+                        End If
+                    Next
+                Next
+            Next
+        Next
+    End Sub
+
+    Private Sub TS_Open_Click(sender As Object, e As EventArgs) Handles TS_Open.Click
+        Dim Datei As String = My.Settings.Path_Savefile
+        If Open_File_Dialog("Savegame (*.sav)|*.sav", Datei) Then
+            My.Settings.Path_Savefile = Datei
+            Savefile_laden()
+        End If
+    End Sub
+
+    Private Sub TS_ReOpen_Click(sender As Object, e As EventArgs) Handles TS_ReOpen.Click
+        Savefile_laden()
+    End Sub
+
+    ''' <summary>
+    ''' Saving itself, backup and messages included, is the Enhanced window's.
+    ''' </summary>
+    Private Sub TS_Save_Click(sender As Object, e As EventArgs) Handles TS_Save.Click
+        If Enhanced.DateiinhaltSavefileEditedEnhanced.SequenceEqual(Dateiinhalt_Savefile_original) Then
+            MessageBox.Show(Sprache.NoChanges, Sprache.CaptionInformation, MessageBoxButtons.OK, MessageBoxIcon.Information)
+        Else
+            Enhanced.TS_Save.PerformClick()
+        End If
+    End Sub
+
+    Private Sub TS_SaveAs_Click(sender As Object, e As EventArgs) Handles TS_SaveAs.Click
+        Enhanced.TS_SaveAs.PerformClick()
+    End Sub
+
+    Private Sub TS_Undo_Click(sender As Object, e As EventArgs) Handles TS_Undo.Click
+        Savefile_laden()
+        MessageBox.Show(Sprache.MessageUndo & vbNewLine & Sprache.MessageUndo1, Sprache.CaptionInformation, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    Private Sub TS_EnhancedMode_Click(sender As Object, e As EventArgs) Handles TS_EnhancedMode.Click
+        Me.Hide()
+        Enhanced.ShowDialog()
+        If Not Enhanced.Beenden Then
+            Me.Show()
+            INFOS_SPIELSTAND_ANZEIGEN()
+        End If
+    End Sub
+
+    Private Sub TS_Settings_Click(sender As Object, e As EventArgs) Handles TS_Settings.Click
+        Settings.ShowDialog()
+        Rulesets_einlesen()
+    End Sub
+
+    Private Sub TS_Changelog_Click(sender As Object, e As EventArgs) Handles TS_Changelog.Click
+        Changelog.ShowDialog()
+    End Sub
+
+    Private Sub TS_About_Click(sender As Object, e As EventArgs) Handles TS_About.Click
+        Info.ShowDialog()
+    End Sub
+
+    Private Sub TS_Quit_Click(sender As Object, e As EventArgs) Handles TS_Quit.Click
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Copies the savegame to Path_Savefile.bak. An existing backup is overwritten with
+    ''' OverwriteBackup or after Yes; No keeps it and goes on. False only when the user stops
+    ''' saving after a failed copy.
+    ''' </summary>
+    Function BackupErstellen(ByRef MessageboxText As String) As Boolean
+        Dim Backup As String = My.Settings.Path_Savefile & ".bak"
+        Try
+            If File.Exists(Backup) AndAlso My.Settings.OverwriteBackup = False Then
+                If MessageBox.Show(Sprache.OverwriteBackupQuestion, Sprache.CaptionConfirm, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Return True
+            End If
+            File.Copy(My.Settings.Path_Savefile, Backup, True)
+            MessageboxText &= Sprache.BackupCreated & vbNewLine
+            Return True
+        Catch ex As Exception
+            If MessageBox.Show(Sprache.BackupFailed & vbNewLine & Sprache.ContinueWithoutBackup, Sprache.CaptionError, MessageBoxButtons.YesNo, MessageBoxIcon.Warning) = DialogResult.Yes Then Return True
+            MessageBox.Show(Sprache.SaveCanceledByUser, Sprache.CaptionCancelByUser, MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return False
+        End Try
     End Function
 
 #End Region

@@ -223,8 +223,8 @@ Public Class Settings
         Using reader As New ResourceReader(Assembly.GetExecutingAssembly.GetManifestResourceStream(resources.BaseName & ".resources"))
             Dim RD As IDictionaryEnumerator = reader.GetEnumerator
             While RD.MoveNext
-                ' Only resources whose value text equals "(Symbol)" are listed as icons.
-                If RD.Value.ToString = "(Symbol)" Then
+                ' Only resources that are icons are listed.
+                If TypeOf RD.Value Is Icon Then
                     ComboBox_Icon.Items.Add(RD.Key.ToString)
                 End If
             End While

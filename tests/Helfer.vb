@@ -1,0 +1,151 @@
+Imports System.Collections.Concurrent
+Imports System.Reflection
+Imports System.Runtime.ExceptionServices
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs every test on one UI thread, so that the program's default form instances are shared as
+''' in the program, starts the program once against the stand-in game, and answers message boxes.
+''' </summary>
+Friend Module Helfer
+    Private ReadOnly Aufträge As New BlockingCollection(Of Action)
+    Private ReadOnly UIFaden As Thread = FadenStarten()
+
+    Private Function FadenStarten() As Thread
+        Dim Faden As New Thread(Sub()
+                                    For Each Auftrag As Action In Aufträge.GetConsumingEnumerable()
+                                        Auftrag()
+                                    Next
+                                End Sub) With {.IsBackground = True}
+        Faden.SetApartmentState(ApartmentState.STA)
+        Faden.Start()
+        Return Faden
+    End Function
+
+    Public Sub AufUI(ByVal Aktion As Action)
+        Dim Fehler As ExceptionDispatchInfo = Nothing
+        Using Fertig As New ManualResetEventSlim
+            Aufträge.Add(Sub()
+                             Try
+                                 Aktion()
+                             Catch ex As Exception
+                                 Fehler = ExceptionDispatchInfo.Capture(ex)
+                             End Try
+                             Fertig.Set()
+                         End Sub)
+            Fertig.Wait()
+        End Using
+        If Fehler IsNot Nothing Then Fehler.Throw()
+    End Sub
+
+    Public ReadOnly Property Einstellungen As OPENXCOM_Trainer.My.MySettings
+        Get
+            Return OPENXCOM_Trainer.My.MySettings.Default
+        End Get
+    End Property
+
+    Public ReadOnly Property Fenster As OPENXCOM_Trainer.My.MyProject.MyForms
+        Get
+            Return OPENXCOM_Trainer.My.MyProject.Forms
+        End Get
+    End Property
+
+    Public ReadOnly Property Stubs As String
+        Get
+            Dim Ordner As String = AppDomain.CurrentDomain.BaseDirectory
+            Do Until Directory.Exists(Path.Combine(Ordner, "stubs"))
+                Ordner = Path.GetDirectoryName(Ordner.TrimEnd(Path.DirectorySeparatorChar))
+            Loop
+            Return Path.Combine(Ordner, "stubs")
+        End Get
+    End Property
+
+    Public Function NeuerOrdner() As String
+        Dim Ordner As String = Path.Combine(Path.GetTempPath(), "oxt-" & Guid.NewGuid.ToString("N"))
+        Directory.CreateDirectory(Ordner)
+        Return Ordner
+    End Function
+
+    ''' <summary>
+    ''' A fresh copy of a sample savegame, which becomes Path_Savefile.
+    ''' </summary>
+    Public Function Spielstand(ByVal Name As String) As String
+        Dim Datei As String = Path.Combine(NeuerOrdner(), Name)
+        File.Copy(Path.Combine(Stubs, "saves", Name), Datei)
+        Einstellungen.Path_Savefile = Datei
+        Return Datei
+    End Function
+
+    ''' <summary>
+    ''' The settings a user has after pointing the Settings window at the stand-in game, with a GUI
+    ''' language folder of its own.
+    ''' </summary>
+    Public Sub EinstellungenSetzen()
+        Dim Spiel As String = Path.Combine(Stubs, "game")
+        Einstellungen.Path_OpenXCom = Path.Combine(Spiel, "openxcom.exe")
+        Einstellungen.Path_GameLanguage_XCOM1 = Path.Combine(Spiel, "standard", "xcom1", "Language")
+        Einstellungen.Path_GameLanguage_XCOM2 = Path.Combine(Spiel, "standard", "xcom2", "Language")
+        Einstellungen.Path_GameLanguage_Settings = Path.Combine(Spiel, "common", "Language")
+        Einstellungen.Game_Language_XCOM1 = "en-US"
+        Einstellungen.Game_Language_XCOM2 = "en-US"
+        Einstellungen.Path_GuiLanguage = NeuerOrdner()
+        Einstellungen.Gui_Language = "English"
+        Einstellungen.PlayMusic = False
+        Einstellungen.SupressMessageBoxes = False
+        Einstellungen.CreateBackup = True
+        Einstellungen.OverwriteBackup = True
+        Einstellungen.AppIcon = 0
+        Einstellungen.ChangeDisplayedName = "Automatisch"
+    End Sub
+
+    ''' <summary>
+    ''' Starts the program once, as it starts itself; later calls only bring the settings back.
+    ''' </summary>
+    Public Sub ProgrammStarten()
+        Dim Ordner As String = Einstellungen.Path_GuiLanguage
+        EinstellungenSetzen()
+        If Fenster.Form1.Visible Then
+            Einstellungen.Path_GuiLanguage = Ordner
+        Else
+            Fenster.Form1.Show()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Opens a fresh copy of a sample savegame through the load sequence of the menu.
+    ''' </summary>
+    Public Function Laden(ByVal Name As String) As String
+        Dim Datei As String = Spielstand(Name)
+        Fenster.Form1.Savefile_laden()
+        Return Datei
+    End Function
+
+    ''' <summary>
+    ''' Runs Aktion and answers each message box that it shows with Antwort; gives back
+    ''' "caption: text" of each, in order.
+    ''' </summary>
+    Public Function Meldungen(ByVal Aktion As Action, Optional ByVal Antwort As DialogResult = DialogResult.OK) As List(Of String)
+        Return Meldungen(Aktion, Function(Text) Antwort)
+    End Function
+
+    Public Function Meldungen(ByVal Aktion As Action, ByVal Antwort As Func(Of String, DialogResult)) As List(Of String)
+        Dim Gesehen As New List(Of String)
+        Dim Beantwortet As New HashSet(Of Form)
+        Using Uhr As New System.Windows.Forms.Timer With {.Interval = 30}
+            AddHandler Uhr.Tick, Sub()
+                                     For Each Dialog As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                         If Dialog.GetType.Name = "MessageBoxForm" AndAlso Beantwortet.Add(Dialog) Then
+                                             Dim Text As String = CStr(Dialog.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialog))
+                                             Gesehen.Add(Dialog.Text & ": " & Text)
+                                             Dialog.DialogResult = Antwort(Text)
+                                         End If
+                                     Next
+                                 End Sub
+            Uhr.Start()
+            Aktion()
+        End Using
+        Return Gesehen
+    End Function
+End Module
