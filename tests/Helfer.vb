@@ -149,3 +149,51 @@ Friend Module Helfer
         Return Gesehen
     End Function
 End Module
+
+Friend Module EnhancedHelfer
+    ''' <summary>
+    ''' Opens the Enhanced window through the menu, as a dialog, runs Aktion once its tree of bases
+    ''' is filled, and closes it again.
+    ''' </summary>
+    Public Sub ImEnhanced(ByVal Aktion As Action)
+        Dim Fehler As ExceptionDispatchInfo = Nothing
+        Using Uhr As New System.Windows.Forms.Timer With {.Interval = 50}
+            AddHandler Uhr.Tick, Sub()
+                                     Dim E = Fenster.Enhanced
+                                     If E.Visible AndAlso E.TreeView1.Nodes.Count > 0 AndAlso Not E.CustomProgressbar1.Visible Then
+                                         Uhr.Stop()
+                                         Try
+                                             Aktion()
+                                         Catch ex As Exception
+                                             Fehler = ExceptionDispatchInfo.Capture(ex)
+                                         End Try
+                                         If Not E.IsDisposed Then E.Close()
+                                     End If
+                                 End Sub
+            Uhr.Start()
+            Fenster.Form1.TS_EnhancedMode.PerformClick()
+        End Using
+        If Fehler IsNot Nothing Then Fehler.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Chooses the tree node of that name ("0-Soldat:1", "1", ...) as a click would.
+    ''' </summary>
+    Public Sub Wählen(ByVal Name As String)
+        Dim Baum As TreeView = Fenster.Enhanced.TreeView1
+        Baum.SelectedNode = Baum.Nodes.Find(Name, True).First
+    End Sub
+
+    ''' <summary>
+    ''' A control of the Enhanced window by its name, Private ones included.
+    ''' </summary>
+    Public Function Feld(Of T As Control)(ByVal Name As String) As T
+        Return DirectCast(Fenster.Enhanced.Controls.Find(Name, True).First, T)
+    End Function
+
+    Public ReadOnly Property Zeilen As List(Of String)
+        Get
+            Return Fenster.Enhanced.DateiinhaltSavefileEditedEnhanced
+        End Get
+    End Property
+End Module

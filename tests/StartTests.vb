@@ -3,6 +3,8 @@ Public Class StartTests
     <Fact>
     Public Sub Start_wendet_Sprache_an_benennt_Zeilen_und_schliesst_Splash()
         AufUI(Sub()
+                  ' A fresh main window, as at the program's start.
+                  Fenster.Form1.Dispose()
                   Dim Gesehen = Meldungen(AddressOf ProgrammStarten)
                   Dim F = Fenster.Form1
                   Assert.Empty(Gesehen)
