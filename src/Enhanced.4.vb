@@ -349,7 +349,7 @@ Partial Public Class Enhanced
     ''' counts lines after StartIndex and the end is inclusive, so AnzahlZeilen + 1 lines are
     ''' searched, capped at the last line.
     ''' </summary>
-    Private Function IndexErmittelnEQUAL(Text As String, Optional MeldungAnzeigen As Boolean = True, Optional StartIndex As Integer = 0, Optional AnzahlZeilen As Integer = -1) As Integer
+    Friend Function IndexErmittelnEQUAL(Text As String, Optional MeldungAnzeigen As Boolean = True, Optional StartIndex As Integer = 0, Optional AnzahlZeilen As Integer = -1) As Integer
         Dim BisZeile As Integer = 0
 
         If StartIndex = -1 Then
@@ -377,7 +377,7 @@ Partial Public Class Enhanced
     ''' <summary>
     ''' This returns the first line from the top that begins with the text.
     ''' </summary>
-    Private Function IndexErmittelnSTARTSWITH(Text As String, Optional MeldungAnzeigen As Boolean = True) As Integer
+    Friend Function IndexErmittelnSTARTSWITH(Text As String, Optional MeldungAnzeigen As Boolean = True) As Integer
         For R As Integer = 0 To DateiinhaltSavefileEditedEnhanced.Count - 1
             If DateiinhaltSavefileEditedEnhanced(R).StartsWith(Text) Then
                 Return R

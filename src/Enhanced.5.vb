@@ -201,7 +201,7 @@ Partial Public Class Enhanced
     ''' of 120 to 121 and leaves an index of 40 as it is. Any new line index field kept in the model
     ''' has to be shifted here too.
     ''' </summary>
-    Private Sub ZeilenIndexAktualisieren(ByVal Index As Integer, hinzugefügteZeilen As Integer) 'Aktualisiert alle Zeilenindex größer dem Index, da Zeile hinzugefügt wurde
+    Friend Sub ZeilenIndexAktualisieren(ByVal Index As Integer, hinzugefügteZeilen As Integer) 'Aktualisiert alle Zeilenindex größer dem Index, da Zeile hinzugefügt wurde
         Dim BasisCount As Integer = -1
         For Each basis In SpielstandEnhanced.basis
             BasisCount += 1

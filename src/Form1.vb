@@ -579,4 +579,241 @@ Partial Public Class Form1
 
 #End Region
 
+#Region "Modifikationen"
+
+    ''' <summary>
+    ''' Messages already shown during one Apply, so that each option reports a missing line once.
+    ''' </summary>
+    Private Gemeldet As New List(Of String)
+
+    Private Sub Melden(ByVal Text As String)
+        If Not Gemeldet.Contains(Text) Then
+            Gemeldet.Add(Text)
+            MessageBox.Show(Text, Sprache.CaptionError, MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The first of the given line texts found in the edited savegame from Start on, within Anzahl
+    ''' further lines (-1: to the end); -1 when none is there.
+    ''' </summary>
+    Private Function ZeileFinden(ByVal Texte() As String, ByVal Start As Integer, ByVal Anzahl As Integer) As Integer
+        For Each Text As String In Texte
+            Dim Index As Integer = Enhanced.IndexErmittelnEQUAL(Text, False, Start, Anzahl)
+            If Index <> -1 Then Return Index
+        Next
+        Return -1
+    End Function
+
+    ''' <summary>
+    ''' Gives the found line the new value; False when it was not found.
+    ''' </summary>
+    Private Function ZeileSetzen(ByVal Index As Integer, ByVal Wert As String) As Boolean
+        If Index = -1 Then Return False
+        Dim Zeilen As List(Of String) = Enhanced.DateiinhaltSavefileEditedEnhanced
+        Zeilen(Index) = WertManipulieren(ZeilenKategorieErmitteln(Zeilen(Index)), Wert)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' The ruleset entry of that category and name for the savegame's version.
+    ''' </summary>
+    Private Function RulesetFinden(ByVal Kategorie As String, ByVal Name As String) As Klasse_Ruleset
+        Return Rulesets.FirstOrDefault(Function(R) R.Kategorie = Kategorie AndAlso R.Name = Name AndAlso R.XCOM_Version = Enhanced.SpielstandEnhanced.int_XCOM1_Version)
+    End Function
+
+    ''' <summary>
+    ''' Applies every checked option to the Enhanced window's copy of the savegame and its model, so
+    ''' that Save, Save as and Undo work on the result.
+    ''' </summary>
+    Private Sub Button_cheaten_Click(sender As Object, e As EventArgs) Handles Button_cheaten.Click
+        Dim Stand As Klasse_Spielstand = Enhanced.SpielstandEnhanced
+        Dim Zeilen As List(Of String) = Enhanced.DateiinhaltSavefileEditedEnhanced
+        Gemeldet.Clear()
+
+        If CheckBox_Option_Geld.Checked Then
+            ' A funds entry is a list item without a key, written as the Enhanced window writes it.
+            Dim Index As Integer = Enhanced.IndexErmittelnEQUAL("funds:", False)
+            If Index <> -1 Then Index = Enhanced.IndexErmittelnEQUAL("  - " & Stand.Geld_zur_Verfügung, False, Index + 1)
+            If Index <> -1 Then
+                Zeilen(Index) = "  - " & CustomUpDown_Option_Geld.Value.ToString
+                Stand.Geld_zur_Verfügung = CInt(CustomUpDown_Option_Geld.Value)
+            End If
+        End If
+
+        If CheckBox_Option_Schwierigkeit.Checked Then
+            If ZeileSetzen(Enhanced.IndexErmittelnEQUAL("difficulty: " & Stand.Schwierigkeitsgrad_int, False), (CInt(CustomUpDown_Option_Schwierigkeit.Value) - 1).ToString) Then
+                Stand.Schwierigkeitsgrad_int = CInt(CustomUpDown_Option_Schwierigkeit.Value) - 1
+            End If
+        End If
+
+        If CheckBox_Option_Warnung_vom_Rat_zurücksetzen.Checked Then
+            If ZeileSetzen(Enhanced.IndexErmittelnEQUAL("warned: " & Stand.Warnung_vom_Rat.ToString.ToLower, False), "false") Then Stand.Warnung_vom_Rat = False
+        End If
+
+        If CheckBox_Option_SetClock.Checked Then
+            Dim Index As Integer = Enhanced.IndexErmittelnEQUAL("time:", False)
+            Do While Index <> -1 AndAlso Index + 1 < Zeilen.Count AndAlso Zeilen(Index + 1).StartsWith("  ")
+                Index += 1
+                If Zeilen(Index).StartsWith("  hour: ") Then ZeileSetzen(Index, "23") : Stand.int_Zeit_Hour = 23
+                If Zeilen(Index).StartsWith("  minute: ") Then ZeileSetzen(Index, "30") : Stand.int_Zeit_Minute = 30
+            Loop
+        End If
+
+        For Each Basis As Klasse_Spielstand.Klasse_Basis In Stand.basis
+            If Basis Is Nothing Then Continue For
+
+            If CheckBox_Option_Flugzeuge_reparieren_betanken_bewaffnen.Checked AndAlso Basis.Schiffe(0) IsNot Nothing Then
+                For Each Schiff As Klasse_Spielstand.Klasse_Basis.Klasse_Basis_Schiffe In Basis.Schiffe
+                    If ZeileSetzen(ZeileFinden({"        damage: " & Schiff.Damage, "      - damage: " & Schiff.Damage}, Schiff.ZeileCraftBeginn, 20), "0") Then Schiff.Damage = 0
+                    Dim Tank As Klasse_Ruleset = RulesetFinden("crafts", Schiff.Type)
+                    If Tank Is Nothing Then
+                        Melden(Sprache.MaxFuelNotFound)
+                    ElseIf ZeileSetzen(ZeileFinden({"        fuel: " & Schiff.Fuel, "      - fuel: " & Schiff.Fuel}, Schiff.ZeileCraftBeginn, 20), Tank.Value.ToString) Then
+                        Schiff.Fuel = Tank.Value
+                    End If
+                    If Not Schiff.HasWeapon Then Continue For
+                    For Each Waffe As Klasse_Spielstand.Klasse_Basis.Klasse_Basis_Schiffe.klasse_craftweapons In Schiff.craftweapons
+                        ' Type "0" is an empty slot.
+                        If Waffe Is Nothing OrElse Waffe.Type = "0" Then Continue For
+                        Dim Munition As Klasse_Ruleset = RulesetFinden("craftWeapons", Waffe.Type)
+                        If Munition Is Nothing Then
+                            Melden(Sprache.MaxAmmoNotFound)
+                            Continue For
+                        End If
+                        If ZeileSetzen(ZeileFinden({"            ammo: " & Waffe.Ammo, "          - ammo: " & Waffe.Ammo}, Waffe.ZeileCraftWeaponBeginn, 3), Munition.Value.ToString) Then Waffe.Ammo = Munition.Value
+                        If ZeileSetzen(ZeileFinden({"            rearming: " & Waffe.rearming, "          - rearming: " & Waffe.rearming}, Waffe.ZeileCraftWeaponBeginn, 3), "false") Then Waffe.rearming = "false"
+                    Next
+                Next
+            End If
+
+            If CheckBox_Option_Forschung_beschleunigen.Checked AndAlso Basis.Forschungsprojekte(0) IsNot Nothing Then
+                For Each Projekt As Klasse_Spielstand.Klasse_Basis.Klasse_Basis_Forschungsprojekte In Basis.Forschungsprojekte
+                    If ZeileSetzen(ZeileFinden({"        spent: " & Projekt.Spent, "      - spent: " & Projekt.Spent}, Projekt.ZeileForschungsBeginn, 4), (Projekt.Cost - 1).ToString) Then
+                        Projekt.Spent = Projekt.Cost - 1
+                    Else
+                        Melden(Sprache.UnexpectedResearch)
+                    End If
+                Next
+            End If
+
+            If CheckBox_Option_SpeedUpNextProduction.Checked AndAlso Basis.Produktionen(0) IsNot Nothing Then
+                For Each Produktion As Klasse_Spielstand.Klasse_Basis.Klasse_Basis_Produktionen In Basis.Produktionen
+                    Dim Regel As Klasse_Ruleset = RulesetFinden("manufacture", Produktion.Item)
+                    If Regel Is Nothing Then
+                        Melden(Sprache.UnexpectedProduktion)
+                        Continue For
+                    End If
+                    ' The last value before the unit being worked on is done, as the Enhanced window's
+                    ' "SpentMaximum" works it out.
+                    Dim Spent As Integer = Regel.Value - 1
+                    If Produktion.Spent >= Regel.Value Then
+                        Spent = Regel.Value * Produktion.Amount - 1
+                        While Spent >= Produktion.Spent + Regel.Value
+                            Spent -= Regel.Value
+                        End While
+                    End If
+                    If ZeileSetzen(ZeileFinden({"        spent: " & Produktion.Spent, "      - spent: " & Produktion.Spent}, Produktion.ZeileProduktionsBeginn, 5), Spent.ToString) Then
+                        Produktion.Spent = Spent
+                    Else
+                        Melden(Sprache.UnexpectedProduktion)
+                    End If
+                Next
+            End If
+
+            If CheckBox_Option_TransfersUndEinkäufebeschleunigen.Checked AndAlso Basis.Transfers(0) IsNot Nothing Then
+                For Each Transfer As Klasse_Spielstand.Klasse_Basis.Klasse_Basis_Transfers In Basis.Transfers
+                    If ZeileSetzen(ZeileFinden({"      - hours: " & Transfer.hours, "        hours: " & Transfer.hours}, Transfer.TransferZeilenBeginn, 0), "1") Then
+                        Transfer.hours = 1
+                    Else
+                        Melden(Sprache.UnexpectedTransfer)
+                    End If
+                Next
+            End If
+
+            If CheckBox_Option_GebäudeFertigstellen.Checked AndAlso Basis.Gebäude(0) IsNot Nothing Then
+                For Each Gebäude As Klasse_Spielstand.Klasse_Basis.Klasse_Basis_Gebäude In Basis.Gebäude
+                    If ZeileSetzen(ZeileFinden({"      - buildTime: " & Gebäude.Buildtime, "        buildTime: " & Gebäude.Buildtime}, Gebäude.Zeilenbeginn, 3), "0") Then Gebäude.Buildtime = 0
+                Next
+            End If
+
+            If (CheckBox_Option_SoldatenHeilen.Checked Or CheckBox_Option_Soldaten_trainieren.Checked) AndAlso Basis.Soldaten(0) IsNot Nothing Then
+                For Each Soldat As Klasse_Spielstand.Klasse_Basis.Klasse_Basis_Soldaten In Basis.Soldaten
+                    If CheckBox_Option_SoldatenHeilen.Checked AndAlso ZeileSetzen(ZeileFinden({"        recovery: " & Soldat.recovery, "      - recovery: " & Soldat.recovery}, Soldat.ZeileSoldatenBeginn, -1), "0") Then
+                        Soldat.recovery = 0
+                    End If
+                    If CheckBox_Option_Soldaten_trainieren.Checked Then
+                        Dim Wert As Integer = CInt(CustomUpDown_Option_Soldaten_trainieren.Value)
+                        For Each Feld As Reflection.FieldInfo In GetType(Klasse_Spielstand.Klasse_Basis.Klasse_Basis_Soldaten.Klasse_Basis_Soldaten_stats).GetFields()
+                            If ZeileSetzen(Enhanced.IndexErmittelnEQUAL("          " & Feld.Name & ": " & CInt(Feld.GetValue(Soldat.Currentstats)), False, Soldat.ZeileCurrentStats, 11), Wert.ToString) Then
+                                Feld.SetValue(Soldat.Currentstats, Wert)
+                            End If
+                        Next
+                    End If
+                Next
+            End If
+        Next
+
+        If Stand.Battlescape AndAlso (CheckBox_Option_HealBleeding.Checked Or CheckBox_Option_KillAllAliens.Checked Or CheckBox_Option_ShowAllAliens.Checked) Then
+            Schlacht_ändern()
+        End If
+
+        ' Last, as a line put in moves every later line.
+        If Checkbox_option_IronmanStatus_wechseln.Checked Then
+            Dim Neu As String = "ironman: " & (Not Stand.Ironman).ToString.ToLower
+            Dim Index As Integer = Enhanced.IndexErmittelnSTARTSWITH("ironman: ", False)
+            If Index <> -1 Then
+                Zeilen(Index) = Neu
+                Stand.Ironman = Not Stand.Ironman
+            Else
+                Index = Enhanced.IndexErmittelnEQUAL("---", False)
+                If Index <> -1 Then
+                    Zeilen.Insert(Index, Neu)
+                    Stand.Ironman = Not Stand.Ironman
+                    Enhanced.ZeilenIndexAktualisieren(Index, 1)
+                End If
+            End If
+        End If
+
+        INFOS_SPIELSTAND_ANZEIGEN()
+        TS_Undo.Enabled = True
+        MessageBox.Show(Sprache.Finished, Sprache.CaptionInformation, MessageBoxButtons.OK, MessageBoxIcon.Information)
+    End Sub
+
+    ''' <summary>
+    ''' The battle options, over each "    - id: " entry under battleGame's units, whose fields
+    ''' stand six spaces in: the players' units have faction 0, the aliens faction 1.
+    ''' </summary>
+    Private Sub Schlacht_ändern()
+        Dim Zeilen As List(Of String) = Enhanced.DateiinhaltSavefileEditedEnhanced
+        Dim Index As Integer = Enhanced.IndexErmittelnEQUAL("  units:", False, Math.Max(0, Enhanced.IndexErmittelnEQUAL("battleGame:", False)))
+        If Index = -1 Then Exit Sub
+
+        Index += 1
+        Do While Index < Zeilen.Count AndAlso Zeilen(Index).StartsWith("    - id: ")
+            Dim Felder As New Dictionary(Of String, Integer)
+            Dim Ende As Integer = Index + 1
+            Do While Ende < Zeilen.Count AndAlso Zeilen(Ende).StartsWith("      ")
+                If Zeilen(Ende).Contains(": ") Then Felder(ZeilenKategorieErmitteln(Zeilen(Ende)).Trim) = Ende
+                Ende += 1
+            Loop
+
+            Dim Fraktion As String = ""
+            If Felder.ContainsKey("faction:") Then Fraktion = Zeilen(Felder("faction:")).Substring(Zeilen(Felder("faction:")).IndexOf(": ") + 2)
+            If Fraktion = "0" AndAlso CheckBox_Option_HealBleeding.Checked AndAlso Felder.ContainsKey("fatalWounds:") Then
+                ZeileSetzen(Felder("fatalWounds:"), "[0, 0, 0, 0, 0, 0]")
+            End If
+            If Fraktion = "1" AndAlso CheckBox_Option_KillAllAliens.Checked Then
+                If Felder.ContainsKey("health:") Then ZeileSetzen(Felder("health:"), "0")
+                If Felder.ContainsKey("status:") Then ZeileSetzen(Felder("status:"), "6")
+            End If
+            If Fraktion = "1" AndAlso CheckBox_Option_ShowAllAliens.Checked AndAlso Felder.ContainsKey("visible:") Then
+                ZeileSetzen(Felder("visible:"), "true")
+            End If
+            Index = Ende
+        Loop
+    End Sub
+
+#End Region
+
 End Class
