@@ -188,7 +188,7 @@ Friend Module EnhancedHelfer
     ''' A control of the Enhanced window by its name, Private ones included.
     ''' </summary>
     Public Function Feld(Of T As Control)(ByVal Name As String) As T
-        Return DirectCast(Fenster.Enhanced.Controls.Find(Name, True).First, T)
+        Return DirectCast(GetType(Enhanced).GetProperty(Name, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(Fenster.Enhanced), T)
     End Function
 
     Public ReadOnly Property Zeilen As List(Of String)

@@ -72,7 +72,7 @@ Public Class ModifikationenTests
                   ' Production: time 100, 150 spent of 3 units, so the second unit ends at 199.
                   Assert.Equal({"buildTime: 0", "spent: 399", "spent: 199", "- hours: 1", "- hours: 1", "- hours: 1"}, Unterschiede(Vorher, Zeilen).Select(Function(U) U.Substring(U.IndexOf(" ") + 1)))
                   Dim Alpha = Fenster.Enhanced.SpielstandEnhanced.basis(0)
-                  Assert.Equal({399, 199, 0}, {Alpha.Forschungsprojekte(0).Spent, Alpha.Produktionen(0).Spent, Alpha.Gebäude(2).Buildtime})
+                  Assert.Equal({399, 199, 0}, {Alpha.Forschungsprojekte(0).Spent, Alpha.Produktionen(0).Spent, Alpha.Gebäude(3).Buildtime})
                   Assert.All(Alpha.Transfers, Sub(T) Assert.Equal(1, T.hours))
               End Sub)
     End Sub

@@ -38,9 +38,9 @@ Public Class RulesetTests
         AufUI(Sub()
                   ProgrammStarten()
                   Laden("xcom1.sav")
-                  ' The second living quarters are still being built and count for nothing.
+                  ' The third living quarters are still being built and count for nothing.
                   For Each Stand In {Fenster.Form1.Spielstand, Fenster.Enhanced.SpielstandEnhanced}
-                      Assert.Equal({50, 50}, Stand.basis.Select(Function(B) B.Wohnraum))
+                      Assert.Equal({100, 50}, Stand.basis.Select(Function(B) B.Wohnraum))
                       Assert.Equal({50, 0}, Stand.basis.Select(Function(B) B.Werkstattraum))
                   Next
               End Sub)
