@@ -533,7 +533,11 @@ Partial Public Class Form1
     Private Sub TS_EnhancedMode_Click(sender As Object, e As EventArgs) Handles TS_EnhancedMode.Click
         Me.Hide()
         Enhanced.ShowDialog()
-        If Not Enhanced.Beenden Then
+        ' Quit in the Enhanced window ends the program; the main window, disabled while the dialog
+        ' was open, is closed once it has ended.
+        If Enhanced.Beenden Then
+            Me.Close()
+        Else
             Me.Show()
             INFOS_SPIELSTAND_ANZEIGEN()
         End If

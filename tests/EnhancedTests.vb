@@ -228,3 +228,95 @@ Public Class EnhancedTests
     End Sub
 End Class
 
+
+Public Class EnhancedMenueTests
+    <Fact>
+    Public Sub Speichern_und_Speichern_unter_mit_Anzeigenamen()
+        AufUI(Sub()
+                  ProgrammStarten()
+                  Dim Datei As String = Laden("xcom1.sav")
+                  ImEnhanced(Sub()
+                                 Dim E = Fenster.Enhanced
+                                 Wählen("Allgemein")
+                                 E.CustomUpDownGeneralLevelSelect.Value = 5
+                                 Assert.Equal("Save: Backup successfully created." & vbNewLine & "Save was successfully.", Assert.Single(Meldungen(Sub() E.TS_Save.PerformClick())))
+                                 Assert.Contains("difficulty: 4", File.ReadAllLines(Datei))
+                                 Assert.True(File.Exists(Datei & ".bak"))
+
+                                 For Each Art In {"Nicht", "Automatisch", "Manuell"}
+                                     Einstellungen.ChangeDisplayedName = Art
+                                     Dim Ziel As String = Path.Combine(NeuerOrdner(), "kopie.sav")
+                                     Fenster.Form1.SaveFileDialog1.FileName = Ziel
+                                     Dim Gesehen = Meldungen(Sub() E.TS_SaveAs.PerformClick(), Eingaben:={Ziel, "Eigener Name"})
+                                     Assert.Equal("Save as...: Save as... was successfully.", Gesehen.Last)
+                                     Dim Name As String = File.ReadAllLines(Ziel)(1)
+                                     Assert.Equal(If(Art = "Nicht", "name: Sample campaign", If(Art = "Automatisch", "name: kopie", "name: Eigener Name")), Name)
+                                     ' The loaded savegame keeps its own name.
+                                     Assert.Equal("name: Sample campaign", Zeilen(1))
+                                 Next
+                             End Sub)
+              End Sub)
+    End Sub
+End Class
+
+Public Class FensterMenueTests
+    ''' <summary>
+    ''' Runs Aktion and closes each window of ours that it shows as a dialog; gives back their titles.
+    ''' </summary>
+    Private Shared Function Schliessen(ByVal Aktion As Action, ParamArray Fenstertypen() As Type) As List(Of String)
+        Dim Gesehen As New List(Of String)
+        Using Uhr As New Timer With {.Interval = 50}
+            AddHandler Uhr.Tick, Sub()
+                                     For Each Dialog As Form In Application.OpenForms.Cast(Of Form).Where(Function(D) D.Visible AndAlso Fenstertypen.Contains(D.GetType)).ToList()
+                                         Gesehen.Add(Dialog.Text & ": " & String.Join(" ", Dialog.Controls.Cast(Of Control).Where(Function(C) C.Visible AndAlso TypeOf C IsNot PictureBox).Select(Function(C) C.Text)))
+                                         Dialog.Close()
+                                     Next
+                                 End Sub
+            Uhr.Start()
+            Aktion()
+        End Using
+        Return Gesehen
+    End Function
+
+    <Fact>
+    Public Sub Changelog_und_Info_aus_beiden_Fenstern_die_danach_wiederkommen()
+        AufUI(Sub()
+                  ProgrammStarten()
+                  Laden("xcom1.sav")
+                  Dim F = Fenster.Form1
+                  Dim Gesehen = Schliessen(Sub()
+                                               F.TS_Changelog.PerformClick()
+                                               F.TS_About.PerformClick()
+                                           End Sub, GetType(Changelog), GetType(Info))
+                  Assert.StartsWith("Changelog: Version 1.0.0", Gesehen(0))
+                  Assert.Contains("Version 1.0.0", Gesehen(1))
+                  Assert.Contains("He who makes a beast of himself", Gesehen(1))
+                  ImEnhanced(Sub()
+                                 Dim E = Fenster.Enhanced
+                                 Gesehen = Schliessen(Sub()
+                                                          E.TS_Changelog.PerformClick()
+                                                          Assert.True(E.Visible)
+                                                          E.TS_About.PerformClick()
+                                                          Assert.True(E.Visible)
+                                                      End Sub, GetType(Changelog), GetType(Info))
+                                 Assert.Equal(2, Gesehen.Count)
+                             End Sub)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Beenden_im_Enhanced_Fenster_schliesst_das_Programm()
+        AufUI(Sub()
+                  ProgrammStarten()
+                  Laden("xcom1.sav")
+                  Dim F = Fenster.Form1
+                  ImEnhanced(Sub() Fenster.Enhanced.TS_Quit.PerformClick())
+                  Application.DoEvents()
+                  Assert.True(Fenster.Enhanced.Beenden)
+                  Assert.False(F.Visible)
+                  Assert.True(F.IsDisposed)
+                  ' The next test starts the program anew.
+                  Fenster.Enhanced.Dispose()
+              End Sub)
+    End Sub
+End Class

@@ -123,23 +123,37 @@ Friend Module Helfer
     End Function
 
     ''' <summary>
-    ''' Runs Aktion and answers each message box that it shows with Antwort; gives back
-    ''' "caption: text" of each, in order.
+    ''' Runs Aktion and answers each message box that it shows with Antwort, and each other dialog
+    ''' (a file dialog, an input box) with OK after writing the next of Eingaben into its text and
+    ''' combo boxes; gives back
+    ''' "caption: text" of each message box and the type name of each other dialog, in order.
     ''' </summary>
-    Public Function Meldungen(ByVal Aktion As Action, Optional ByVal Antwort As DialogResult = DialogResult.OK) As List(Of String)
-        Return Meldungen(Aktion, Function(Text) Antwort)
+    Public Function Meldungen(ByVal Aktion As Action, Optional ByVal Antwort As DialogResult = DialogResult.OK, Optional ByVal Eingaben() As String = Nothing) As List(Of String)
+        Return Meldungen(Aktion, Function(Text) Antwort, Eingaben)
     End Function
 
-    Public Function Meldungen(ByVal Aktion As Action, ByVal Antwort As Func(Of String, DialogResult)) As List(Of String)
+    Public Function Meldungen(ByVal Aktion As Action, ByVal Antwort As Func(Of String, DialogResult), Optional ByVal Eingaben() As String = Nothing) As List(Of String)
         Dim Gesehen As New List(Of String)
+        Dim Offen As New Queue(Of String)(If(Eingaben, {}))
         Dim Beantwortet As New HashSet(Of Form)
         Using Uhr As New System.Windows.Forms.Timer With {.Interval = 30}
             AddHandler Uhr.Tick, Sub()
                                      For Each Dialog As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                         If Dialog.GetType.Name = "MessageBoxForm" AndAlso Beantwortet.Add(Dialog) Then
-                                             Dim Text As String = CStr(Dialog.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialog))
-                                             Gesehen.Add(Dialog.Text & ": " & Text)
-                                             Dialog.DialogResult = Antwort(Text)
+                                         If Dialog.GetType.Name = "MessageBoxForm" Then
+                                             If Beantwortet.Add(Dialog) Then
+                                                 Dim Text As String = CStr(Dialog.GetType.GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialog))
+                                                 Gesehen.Add(Dialog.Text & ": " & Text)
+                                                 Dialog.DialogResult = Antwort(Text)
+                                             End If
+                                         ElseIf Dialog.GetType.Namespace <> GetType(Form1).Namespace AndAlso Dialog.Visible AndAlso Beantwortet.Add(Dialog) Then
+                                             Gesehen.Add(Dialog.GetType.Name)
+                                             Dim Eingabe As String = Offen.Dequeue
+                                             For Each Feld As Control In Alle(Dialog).Where(Function(C) TypeOf C Is TextBox Or TypeOf C Is ComboBox)
+                                                 Feld.Text = Eingabe
+                                             Next
+                                             ' A file dialog takes its name only from its own Open or Save button.
+                                             Dim Knopf As Button = Alle(Dialog).OfType(Of Button).FirstOrDefault(Function(K) K.Text.Replace("&", "") = "Save" Or K.Text.Replace("&", "") = "Open")
+                                             If Knopf IsNot Nothing Then Knopf.PerformClick() Else Dialog.DialogResult = DialogResult.OK
                                          End If
                                      Next
                                  End Sub
@@ -147,6 +161,10 @@ Friend Module Helfer
             Aktion()
         End Using
         Return Gesehen
+    End Function
+
+    Private Function Alle(ByVal Behälter As Control) As IEnumerable(Of Control)
+        Return Behälter.Controls.Cast(Of Control).SelectMany(Function(C) {C}.Concat(Alle(C)))
     End Function
 End Module
 
