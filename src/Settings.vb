@@ -16,6 +16,11 @@ Public Class Settings
         CheckBox_SupressMessageBoxes.Checked = My.Settings.SupressMessageBoxes
         CheckBox_OverwriteBackup.Checked = My.Settings.OverwriteBackup
         CheckBox_BackgroundMusic.Checked = My.Settings.PlayMusic
+        ' The designer's checked boxes no longer overwrite the saved choices while the window is
+        ' made; the window shows them instead.
+        RB_NichtAendern.Checked = My.Settings.ChangeDisplayedName = "Nicht"
+        RB_Automatisch.Checked = My.Settings.ChangeDisplayedName = "Automatisch"
+        RB_Manuell.Checked = My.Settings.ChangeDisplayedName = "Manuell"
 
         ' Exactly one row is kept so that cell (0,0), which FormClosing clears, always exists.
         datagridview_openxcom.Rows.Clear()
@@ -415,12 +420,15 @@ Public Class Settings
 
     'RADIO CHANGE DISPLAYED NAME
     Private Sub RB_NichtAendern_CheckedChanged(sender As Object, e As EventArgs) Handles RB_NichtAendern.CheckedChanged
+        If form_load Then Exit Sub
         My.Settings.ChangeDisplayedName = "Nicht"
     End Sub
     Private Sub RB_Automatisch_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Automatisch.CheckedChanged
+        If form_load Then Exit Sub
         My.Settings.ChangeDisplayedName = "Automatisch"
     End Sub
     Private Sub RB_Manuell_CheckedChanged(sender As Object, e As EventArgs) Handles RB_Manuell.CheckedChanged
+        If form_load Then Exit Sub
         My.Settings.ChangeDisplayedName = "Manuell"
     End Sub
 
@@ -430,6 +438,7 @@ Public Class Settings
     End Sub
 
     Private Sub CheckBox_OverriteBackup_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_OverwriteBackup.CheckedChanged
+        If form_load Then Exit Sub
         My.Settings.OverwriteBackup = CheckBox_OverwriteBackup.Checked
     End Sub
 

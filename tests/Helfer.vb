@@ -98,6 +98,8 @@ Friend Module Helfer
         Einstellungen.OverwriteBackup = True
         Einstellungen.AppIcon = 0
         Einstellungen.ChangeDisplayedName = "Automatisch"
+        Einstellungen.Path_Image_XCOM1 = ""
+        Einstellungen.Path_Image_XCOM2 = ""
     End Sub
 
     ''' <summary>
@@ -170,28 +172,36 @@ End Module
 
 Friend Module EnhancedHelfer
     ''' <summary>
-    ''' Opens the Enhanced window through the menu, as a dialog, runs Aktion once its tree of bases
-    ''' is filled, and closes it again.
+    ''' Opens a window as a dialog through Öffnen, runs Aktion once it is shown (and Bereit), and
+    ''' closes it again.
     ''' </summary>
-    Public Sub ImEnhanced(ByVal Aktion As Action)
+    Public Sub ImDialog(ByVal Dialog As Func(Of Form), ByVal Öffnen As Action, ByVal Aktion As Action, Optional ByVal Bereit As Func(Of Boolean) = Nothing)
         Dim Fehler As ExceptionDispatchInfo = Nothing
         Using Uhr As New System.Windows.Forms.Timer With {.Interval = 50}
             AddHandler Uhr.Tick, Sub()
-                                     Dim E = Fenster.Enhanced
-                                     If E.Visible AndAlso E.TreeView1.Nodes.Count > 0 AndAlso Not E.CustomProgressbar1.Visible Then
+                                     Dim Fenster As Form = Dialog()
+                                     If Fenster.Visible AndAlso (Bereit Is Nothing OrElse Bereit()) Then
                                          Uhr.Stop()
                                          Try
                                              Aktion()
                                          Catch ex As Exception
                                              Fehler = ExceptionDispatchInfo.Capture(ex)
                                          End Try
-                                         If Not E.IsDisposed Then E.Close()
+                                         If Not Fenster.IsDisposed AndAlso Fenster.Visible Then Fenster.Close()
                                      End If
                                  End Sub
             Uhr.Start()
-            Fenster.Form1.TS_EnhancedMode.PerformClick()
+            Öffnen()
         End Using
         If Fehler IsNot Nothing Then Fehler.Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the Enhanced window through the menu and runs Aktion once its tree of bases is filled.
+    ''' </summary>
+    Public Sub ImEnhanced(ByVal Aktion As Action)
+        ImDialog(Function() Fenster.Enhanced, Sub() Fenster.Form1.TS_EnhancedMode.PerformClick(), Aktion,
+                 Function() Fenster.Enhanced.TreeView1.Nodes.Count > 0 AndAlso Not Fenster.Enhanced.CustomProgressbar1.Visible)
     End Sub
 
     ''' <summary>
