@@ -39,6 +39,16 @@ Public Class EnhancedTests
     End Sub
 
     <Fact>
+    Public Sub Baum_der_zweiten_Version_nennt_Aquanauten_und_U_Boote()
+        MitXcom1(Sub()
+                     Assert.Equal({"Aquanauts", "FLYING SUB", "Base facilities", "Personnel"}, E.TreeView1.Nodes(1).Nodes.Cast(Of TreeNode).Select(Function(N) N.Text))
+                     Wählen("0-Soldat:0")
+                     Assert.Equal({"NONE", "PLASTIC AQUA ARMOR"}, E.ComboBoxSoldierArmor.Items.Cast(Of String))
+                     Assert.NotNull(E.PictureBox_Soldier.Image)
+                 End Sub, "xcom2.sav")
+    End Sub
+
+    <Fact>
     Public Sub Allgemein_Geld_Schwierigkeit_Ironman_und_Warnung()
         MitXcom1(Sub()
                      Wählen("Allgemein")
