@@ -29,7 +29,7 @@ Namespace UI
         ''' <summary>
         ''' 0 to 1; a bar without range (MaxValue = MinValue) counts as empty.
         ''' </summary>
-        Public ReadOnly Property Anteil As Double
+        Private ReadOnly Property Anteil As Double
             Get
                 If MaxValue = MinValue Then Return 0
                 Return Math.Max(0, Math.Min(1, (_Value - MinValue) / (MaxValue - MinValue)))
