@@ -486,13 +486,11 @@ Partial Public Class Form1
                 Basis.Werkstattraum = 0
                 For Each Gebäude As Klasse_Spielstand.Klasse_Basis.Klasse_Basis_Gebäude In Basis.Gebäude
                     If Gebäude Is Nothing OrElse Gebäude.Buildtime <> 0 Then Continue For
-                    For Each Regel As Klasse_Ruleset In Rulesets
-                        If Regel.Kategorie = "facilities" AndAlso Regel.Name = Gebäude.Type AndAlso Regel.XCOM_Version = Stand.int_XCOM1_Version Then
-                            Basis.Wohnraum += Regel.Personnel
-                            Basis.Werkstattraum += Regel.Workshops
-                            Exit For
-                        End If
-                    Next
+                    Dim Regel As Klasse_Ruleset = RulesetFinden("facilities", Gebäude.Type)
+                    If Regel IsNot Nothing Then
+                        Basis.Wohnraum += Regel.Personnel
+                        Basis.Werkstattraum += Regel.Workshops
+                    End If
                 Next
             Next
         Next
