@@ -207,17 +207,16 @@ Partial Public Class Enhanced
             BasisCount += 1
 
             ' An element 0 of Nothing marks an empty array. The researcher and engineer indexes
-            ' are shifted only inside this soldier check, so a base without soldiers keeps them
-            ' unchanged.
+            ' are shifted for every base.
+            If SpielstandEnhanced.basis(BasisCount).ForscherZeilenIndex > Index Then
+                SpielstandEnhanced.basis(BasisCount).ForscherZeilenIndex += hinzugefügteZeilen
+            End If
+
+            If SpielstandEnhanced.basis(BasisCount).IngenieureZeilenIndex > Index Then
+                SpielstandEnhanced.basis(BasisCount).IngenieureZeilenIndex += hinzugefügteZeilen
+            End If
+
             If Not SpielstandEnhanced.basis(BasisCount).Soldaten(0) Is Nothing Then
-                If SpielstandEnhanced.basis(BasisCount).ForscherZeilenIndex > Index Then
-                    SpielstandEnhanced.basis(BasisCount).ForscherZeilenIndex += hinzugefügteZeilen
-                End If
-
-                If SpielstandEnhanced.basis(BasisCount).IngenieureZeilenIndex > Index Then
-                    SpielstandEnhanced.basis(BasisCount).IngenieureZeilenIndex += hinzugefügteZeilen
-                End If
-
                 For i = 0 To SpielstandEnhanced.basis(BasisCount).Soldaten.Length - 1
                     If SpielstandEnhanced.basis(BasisCount).Soldaten(i).ZeileSoldatenBeginn > Index Then
                         SpielstandEnhanced.basis(BasisCount).Soldaten(i).ZeileSoldatenBeginn += hinzugefügteZeilen
@@ -254,6 +253,14 @@ Partial Public Class Enhanced
                 For i = 0 To SpielstandEnhanced.basis(BasisCount).Items.Length - 1
                     If SpielstandEnhanced.basis(BasisCount).Items(i).ZeileItemBeginn > Index Then
                         SpielstandEnhanced.basis(BasisCount).Items(i).ZeileItemBeginn += hinzugefügteZeilen
+                    End If
+                Next
+            End If
+
+            If Not SpielstandEnhanced.basis(BasisCount).Transfers(0) Is Nothing Then
+                For i = 0 To SpielstandEnhanced.basis(BasisCount).Transfers.Length - 1
+                    If SpielstandEnhanced.basis(BasisCount).Transfers(i).TransferZeilenBeginn > Index Then
+                        SpielstandEnhanced.basis(BasisCount).Transfers(i).TransferZeilenBeginn += hinzugefügteZeilen
                     End If
                 Next
             End If

@@ -272,8 +272,7 @@ Partial Public Class Form1
         If OpenFileDialog1.ShowDialog <> DialogResult.OK Then
             Return False
         Else
-            ' The returned path is always lower-cased.
-            gewählte_Datei = OpenFileDialog1.FileName.ToLower
+            gewählte_Datei = OpenFileDialog1.FileName
             Return True
         End If
     End Function

@@ -9,7 +9,7 @@ Partial Public Class Form1
     ''' Text searched by Übersetzung and ÜbersetzungZurück; both rely on its key: "text" line
     ''' layout.
     ''' </summary>
-    Dim Dateiinhalt_GameLanguage As String
+    Dim Dateiinhalt_GameLanguage As String = ""
     Public Spielstand As Klasse_Spielstand
 
 #Region "General"

@@ -37,8 +37,8 @@ Public Class EinstellungenTests
                                  Meldungen(Sub() S.Button_openxcom.PerformClick(), Eingaben:={Exe})
                                  Assert.False(S.Timer1.Enabled)
                                  Assert.True(String.IsNullOrEmpty(S.ToolTip1.GetToolTip(S.ComboBox_XCOM1Language)))
-                                 Assert.Equal(Exe.ToLower, Einstellungen.Path_OpenXCom)
-                                 Dim Spiel As String = Path.GetDirectoryName(Exe.ToLower)
+                                 Assert.Equal(Exe, Einstellungen.Path_OpenXCom)
+                                 Dim Spiel As String = Path.GetDirectoryName(Exe)
                                  Assert.Equal({Path.Combine(Spiel, "standard", "xcom1", "Language"), Path.Combine(Spiel, "standard", "xcom2", "Language"), Path.Combine(Spiel, "common", "Language")},
                                               {Einstellungen.Path_GameLanguage_XCOM1, Einstellungen.Path_GameLanguage_XCOM2, Einstellungen.Path_GameLanguage_Settings})
                                  Assert.Equal("en-US", S.ComboBox_XCOM2Language.SelectedItem)
@@ -181,6 +181,21 @@ Public Class EinstellungenTests
                                                                    Assert.True(I.Label_dr_johnson_deutsch.Visible)
                                                                    Assert.False(I.Label_dr_johnson_english.Visible)
                                                                End Sub)
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Nie_gesetzte_Einstellungen_kommen_nach_dem_Speichern_mit_ihrem_Wert_zurueck()
+        AufUI(Sub()
+                  ' A data folder of its own, so that no value of an earlier run is read.
+                  Environment.SetEnvironmentVariable("XDG_DATA_HOME", NeuerOrdner())
+                  Dim Neu As New OPENXCOM_Trainer.My.MySettings
+                  Neu.Path_Savefile = Path.Combine(NeuerOrdner(), "kilo.sav")
+                  Neu.Save()
+                  Dim Wieder As New OPENXCOM_Trainer.My.MySettings
+                  Assert.Equal(Neu.Path_Savefile, Wieder.Path_Savefile)
+                  Assert.Equal("Automatisch", Wieder.ChangeDisplayedName)
+                  Assert.True(Wieder.CreateBackup)
               End Sub)
     End Sub
 End Class

@@ -236,6 +236,23 @@ Public Class EnhancedTests
                      Assert.Equal(4, Alpha.Gebäude(3).Buildtime)
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Transfers_und_Personal_nach_einer_eingefuegten_Zeile()
+        MitXcom1(Sub()
+                     Dim Vorher As List(Of String) = Zeilen.ToList
+                     Wählen("Allgemein")
+                     E.CheckBox_General_Option_IronMan.Checked = True
+                     Assert.Empty(Meldungen(Sub()
+                                                Wählen("0-Transfer:0")
+                                                Feld(Of CustomUpDown)("CustomUpDown_transfersQuantity").Value = 7
+                                                Wählen("1-Wissenschaftler:")
+                                                Feld(Of CustomUpDown)("CustomUpDown_Personal").Value = 6
+                                            End Sub))
+                     Assert.Equal("        itemQty: 7", Zeilen(Vorher.IndexOf("        itemQty: 5") + 1))
+                     Assert.Equal("    scientists: 6", Zeilen(Vorher.LastIndexOf("    scientists: 5") + 1))
+                 End Sub)
+    End Sub
 End Class
 
 

@@ -131,4 +131,32 @@ Public Class SpielstandTests
                   Next
               End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Kampf_als_erster_Spielstand_nach_dem_Start()
+        AufUI(Sub()
+                  ProgrammStarten()
+                  Using F As New Form1
+                      F.Show()
+                      Spielstand("battle.sav")
+                      Assert.Empty(Meldungen(Sub() F.Savefile_laden()))
+                      Assert.True(F.Savefile_eingelesen And F.Spielstand.Battlescape)
+                      Assert.Equal("Battlescape: UFO Crash Recovery, Turn 3", F.DataGrid_general(0, 0).Value)
+                      F.Close()
+                  End Using
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Oeffnen_nimmt_den_Pfad_mit_Grossbuchstaben_wie_gewaehlt()
+        AufUI(Sub()
+                  ProgrammStarten()
+                  Dim Datei As String = Path.Combine(NeuerOrdner(), "Saves", "Kilo.sav")
+                  Directory.CreateDirectory(Path.GetDirectoryName(Datei))
+                  File.Copy(Path.Combine(Stubs, "saves", "xcom1.sav"), Datei)
+                  Meldungen(Sub() Fenster.Form1.TS_Open.PerformClick(), Eingaben:={Datei})
+                  Assert.Equal(Datei, Einstellungen.Path_Savefile)
+                  Assert.True(Fenster.Form1.Savefile_eingelesen)
+              End Sub)
+    End Sub
 End Class

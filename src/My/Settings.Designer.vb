@@ -19,6 +19,15 @@ Namespace My
             End If
         End Sub
 
+        ' Mono's settings provider writes a setting that was never assigned in the run as an empty
+        ' value; assigning each one its own value first keeps it.
+        Public Overrides Sub Save()
+            For Each Eintrag As Global.System.Configuration.SettingsProperty In Properties
+                Me(Eintrag.Name) = Me(Eintrag.Name)
+            Next
+            MyBase.Save()
+        End Sub
+
         Public Shared ReadOnly Property [Default]() As MySettings
             Get
                 If Not addedHandler Then
