@@ -151,28 +151,36 @@ Partial Public Class Enhanced
         '1.Fall---  ironman: false
         If Not form_Load = True Then
             If Form1.Savefile_eingelesen = True Then
-                Dim Index As Integer = IndexErmittelnSTARTSWITH("ironman: ", False)
-
-                If Not Index = -1 Then
-                    ' Boolean.ToString gives "True" or "False". Lowering it matches the
-                    ' "true"/"false" spelling used in the file.
-                    DateiinhaltSavefileEditedEnhanced(Index) = "ironman: " & CheckBox_General_Option_IronMan.Checked.ToString.ToLower
-                    SpielstandEnhanced.Ironman = CheckBox_General_Option_IronMan.Checked
-                Else
-                    ' With no ironman line yet, the new one is inserted at the first "---" line.
-                    ' This moves the "---" and everything after it down by one, so stored line
-                    ' indexes must be shifted right away.
-                    Index = IndexErmittelnEQUAL("---", True, 0, -1)
-
-                    If Not Index = -1 Then
-                        DateiinhaltSavefileEditedEnhanced.Insert(Index, "ironman: " & CheckBox_General_Option_IronMan.Checked.ToString.ToLower)
-                        SpielstandEnhanced.Ironman = CheckBox_General_Option_IronMan.Checked
-                        ' Index is now the inserted line itself; only indexes after it move.
-                        ZeilenIndexAktualisieren(Index, 1)
-                    End If
-
-                End If
+                IronmanSetzen(CheckBox_General_Option_IronMan.Checked, True)
             End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes Wert into the ironman line, or puts a new line in where there is none yet; the main
+    ''' window's Switch IRONMAN writes through here too. MeldungAnzeigen as in IndexErmittelnEQUAL.
+    ''' </summary>
+    Friend Sub IronmanSetzen(ByVal Wert As Boolean, ByVal MeldungAnzeigen As Boolean)
+        Dim Index As Integer = IndexErmittelnSTARTSWITH("ironman: ", False)
+
+        If Not Index = -1 Then
+            ' Boolean.ToString gives "True" or "False". Lowering it matches the
+            ' "true"/"false" spelling used in the file.
+            DateiinhaltSavefileEditedEnhanced(Index) = "ironman: " & Wert.ToString.ToLower
+            SpielstandEnhanced.Ironman = Wert
+        Else
+            ' With no ironman line yet, the new one is inserted at the first "---" line.
+            ' This moves the "---" and everything after it down by one, so stored line
+            ' indexes must be shifted right away.
+            Index = IndexErmittelnEQUAL("---", MeldungAnzeigen, 0, -1)
+
+            If Not Index = -1 Then
+                DateiinhaltSavefileEditedEnhanced.Insert(Index, "ironman: " & Wert.ToString.ToLower)
+                SpielstandEnhanced.Ironman = Wert
+                ' Index is now the inserted line itself; only indexes after it move.
+                ZeilenIndexAktualisieren(Index, 1)
+            End If
+
         End If
     End Sub
 

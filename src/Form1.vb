@@ -762,19 +762,7 @@ Partial Public Class Form1
 
         ' Last, as a line put in moves every later line.
         If Checkbox_option_IronmanStatus_wechseln.Checked Then
-            Dim Neu As String = "ironman: " & (Not Stand.Ironman).ToString.ToLower
-            Dim Index As Integer = Enhanced.IndexErmittelnSTARTSWITH("ironman: ", False)
-            If Index <> -1 Then
-                Zeilen(Index) = Neu
-                Stand.Ironman = Not Stand.Ironman
-            Else
-                Index = Enhanced.IndexErmittelnEQUAL("---", False)
-                If Index <> -1 Then
-                    Zeilen.Insert(Index, Neu)
-                    Stand.Ironman = Not Stand.Ironman
-                    Enhanced.ZeilenIndexAktualisieren(Index, 1)
-                End If
-            End If
+            Enhanced.IronmanSetzen(Not Stand.Ironman, False)
         End If
 
         INFOS_SPIELSTAND_ANZEIGEN()
