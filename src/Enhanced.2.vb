@@ -54,6 +54,7 @@ Partial Public Class Enhanced
         Me.CustomProgressbar1.MaxValue = 0
 
         For Each X As Klasse_Basis In Me.SpielstandEnhanced.basis
+            If X Is Nothing Then Continue For
             Me.CustomProgressbar1.MaxValue += 1
 
             'Soldaten
@@ -118,8 +119,9 @@ Partial Public Class Enhanced
     End Sub
 
     Private Sub TreeViewfüllen()
-        ' With no bases the tree is left as it was and the progress bar stays as Enhanced_Load
-        ' left it.
+        ' With no bases the tree is left empty, the general tab is shown at once and the progress
+        ' bar stays as Enhanced_Load left it.
+        Me.TreeView1.Nodes.Clear()
         If Not Me.SpielstandEnhanced.basis(0) Is Nothing Then
             Dim BasisIndex As Integer, Subindex As Integer, Subsubindex As Integer
 
@@ -127,7 +129,6 @@ Partial Public Class Enhanced
 
             BasisIndex = 0
             Subindex = 0
-            Me.TreeView1.Nodes.Clear()
 
             'Add General...
             Me.TreeView1.Nodes.Add(Form1.Sprache.General)
@@ -331,6 +332,8 @@ Partial Public Class Enhanced
             Me.TreeView1.Focus()
             ' Selecting node 0 raises AfterSelect, which shows the general tab.
             Me.TreeView1.SelectedNode = Me.TreeView1.Nodes(0)
+        Else
+            TabAllgemeinAnzeigen()
         End If
     End Sub
 

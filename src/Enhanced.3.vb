@@ -87,56 +87,14 @@ Partial Public Class Enhanced
         Else
             If SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemID = "scientists" Then
                 ' The upper bound for scientists is the free living space plus the people already
-                ' in this transfer. From that, one place is taken off per soldier, along with the
-                ' staff assigned to research and production and the idle engineers and scientists.
-                ' Example: space 20, transfer 5, 3 soldiers, 4 in research, 2 in production, 1
-                ' engineer and 2 scientists give 25 - 3 - 4 - 2 - 1 - 2 = 13.
+                ' in this transfer. Soldiers and staff, at work or on their way, have already been
+                ' taken off the free space. Example: 13 free places and a transfer of 5 give 18.
                 CustomUpDown_transfersQuantity.Maximum = SpielstandEnhanced.basis(BasisIndex).Wohnraum + SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty
-                ' An empty soldier list shows up as a first element of Nothing, and then the loop
-                ' is skipped. Otherwise the loop takes off one place per soldier, which comes to
-                ' the array length.
-                If SpielstandEnhanced.basis(BasisIndex).Soldaten(0) IsNot Nothing Then
-                    For i = 0 To SpielstandEnhanced.basis(BasisIndex).Soldaten.Length - 1
-                        CustomUpDown_transfersQuantity.Maximum -= 1
-                    Next
-                End If
-                ' The Assigned count of every research project is subtracted. This is skipped when
-                ' the first slot is Nothing.
-                If SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(0) IsNot Nothing Then
-                    For i = 0 To SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte.Length - 1
-                        CustomUpDown_transfersQuantity.Maximum -= SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(i).Assigned
-                    Next
-                End If
-                ' The Assigned count of every production is subtracted in the same way.
-                If SpielstandEnhanced.basis(BasisIndex).Produktionen(0) IsNot Nothing Then
-                    For i = 0 To SpielstandEnhanced.basis(BasisIndex).Produktionen.Length - 1
-                        CustomUpDown_transfersQuantity.Maximum -= SpielstandEnhanced.basis(BasisIndex).Produktionen(i).Assigned
-                    Next
-                End If
-                CustomUpDown_transfersQuantity.Maximum -= SpielstandEnhanced.basis(BasisIndex).Ingenieure
-                CustomUpDown_transfersQuantity.Maximum -= SpielstandEnhanced.basis(BasisIndex).Forscher
                 CustomUpDown_transfersQuantity.Value = SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty
             ElseIf SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemID = "engineers" Then
                 ' This is the same bound as for scientists, worked out the same way for an
                 ' engineer transfer.
                 CustomUpDown_transfersQuantity.Maximum = SpielstandEnhanced.basis(BasisIndex).Wohnraum + SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty
-                If SpielstandEnhanced.basis(BasisIndex).Soldaten(0) IsNot Nothing Then
-                    For i = 0 To SpielstandEnhanced.basis(BasisIndex).Soldaten.Length - 1
-                        CustomUpDown_transfersQuantity.Maximum -= 1
-                    Next
-                End If
-                If SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(0) IsNot Nothing Then
-                    For i = 0 To SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte.Length - 1
-                        CustomUpDown_transfersQuantity.Maximum -= SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(i).Assigned
-                    Next
-                End If
-                If SpielstandEnhanced.basis(BasisIndex).Produktionen(0) IsNot Nothing Then
-                    For i = 0 To SpielstandEnhanced.basis(BasisIndex).Produktionen.Length - 1
-                        CustomUpDown_transfersQuantity.Maximum -= SpielstandEnhanced.basis(BasisIndex).Produktionen(i).Assigned
-                    Next
-                End If
-                CustomUpDown_transfersQuantity.Maximum -= SpielstandEnhanced.basis(BasisIndex).Ingenieure
-                CustomUpDown_transfersQuantity.Maximum -= SpielstandEnhanced.basis(BasisIndex).Forscher
                 CustomUpDown_transfersQuantity.Value = SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty
             Else
                 ' Ordinary items have a flat cap of 999.
@@ -233,10 +191,11 @@ Partial Public Class Enhanced
     Private Sub TabProduktionenAnzeigen()
         form_Load = True
         ' A result of -1 from the "Check" calculation marks an inconsistent production. Yes runs
-        ' the correction and then the normal fill below. No disables the tab and pins the controls
-        ' to the saved values.
-        If ProduktionenBerechnungen("Check") = -1 Then
-            If MessageBox.Show(Form1.Sprache.IncorrectProduction, Form1.Sprache.CaptionError, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
+        ' the correction and then the normal fill below. No, like a production without a ruleset,
+        ' disables the tab and pins the controls to the saved values.
+        Dim OhneRegel As Boolean = IndexProduktionErmitteln() = -1
+        If OhneRegel OrElse ProduktionenBerechnungen("Check") = -1 Then
+            If Not OhneRegel AndAlso MessageBox.Show(Form1.Sprache.IncorrectProduction, Form1.Sprache.CaptionError, MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then
                 ProduktionenBerechnungen("Korrektur")
             Else
                 TabControlBasisAuflistung.Enabled = False
@@ -249,6 +208,7 @@ Partial Public Class Enhanced
                 CustomUpDownProductionSpent.Minimum = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Spent
                 CustomUpDownProductionSpent.Maximum = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Spent
                 CustomUpDownProductionSpent.Value = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Spent
+                form_Load = False
                 Exit Sub
             End If
         End If

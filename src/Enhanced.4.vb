@@ -146,6 +146,7 @@ Partial Public Class Enhanced
 
         'Rüstungen aus Soldaten (ohne unerwünschte doppelte Einträge)
         For B = 0 To SpielstandEnhanced.basis.Length - 1
+            If SpielstandEnhanced.basis(B) Is Nothing Then Continue For
             For S = 0 To SpielstandEnhanced.basis(B).Soldaten.Length - 1
                 Dim vorhanden As String = String.Empty
 
@@ -225,7 +226,7 @@ Partial Public Class Enhanced
 
     ''' <summary>
     ''' This finds the ruleset of the selected production for the current game version. If there is
-    ''' none it shows a message and returns -1, so callers index Rulesets with the result.
+    ''' none it shows a message and returns -1, and the production tab stays locked.
     ''' </summary>
     Private Function IndexProduktionErmitteln() As Integer
 
@@ -274,11 +275,12 @@ Partial Public Class Enhanced
                     Next
                 Next
                 ' This production's own Assigned was taken off above, so it is added back. The
-                ' limit is then the free space it could use, capped by the base's engineers.
+                ' limit is its own engineers plus the free space or, where fewer, the base's free
+                ' engineers.
                 If WerkstattraumVerfügbar < SpielstandEnhanced.basis(BasisIndex).Ingenieure Then
                     Return WerkstattraumVerfügbar + SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Assigned
                 Else
-                    Return SpielstandEnhanced.basis(BasisIndex).Ingenieure
+                    Return SpielstandEnhanced.basis(BasisIndex).Ingenieure + SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Assigned
                 End If
             Case "AmountMinimum"
                 Dim Projektkosten As Integer = Form1.Rulesets(IndexProduktionErmitteln()).Value

@@ -213,6 +213,7 @@ Partial Public Class Enhanced
         Dim BasisCount As Integer = -1
         For Each basis In SpielstandEnhanced.basis
             BasisCount += 1
+            If basis Is Nothing Then Continue For
 
             ' An element 0 of Nothing marks an empty array. The researcher and engineer indexes
             ' are shifted for every base.
@@ -373,7 +374,7 @@ Partial Public Class Enhanced
             ElseIf SpielstandEnhanced.basis(BasisIndex).Schiffe(RaumschiffIndex).HasWeapon AndAlso SpielstandEnhanced.basis(BasisIndex).Schiffe(RaumschiffIndex).craftweapons(1).rearming = "true" Then
                 SpielstandEnhanced.basis(BasisIndex).Schiffe(RaumschiffIndex).Status = "STR_REARMING"
             ElseIf SpielstandEnhanced.basis(BasisIndex).Schiffe(RaumschiffIndex).Fuel < MaxFuel Then
-                SpielstandEnhanced.basis(BasisIndex).Schiffe(RaumschiffIndex).Status = "REFUELLING"
+                SpielstandEnhanced.basis(BasisIndex).Schiffe(RaumschiffIndex).Status = "STR_REFUELLING"
             Else
                 SpielstandEnhanced.basis(BasisIndex).Schiffe(RaumschiffIndex).Status = "STR_READY"
             End If

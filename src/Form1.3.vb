@@ -243,9 +243,9 @@ Partial Public Class Form1
                             Neue_Basis_instanzieren()
                             AUSWERTUNG_BASISDATEN(Text, -1)
                             'Bezüglich Basen
-                        ElseIf Text.StartsWith("    ") And Text.Substring(4, 1) <> " " Then
+                        ElseIf Text.StartsWith("    ") AndAlso Text.Substring(4, 1) <> " " Then
                             AUSWERTUNG_BASISDATEN(Text, ZeilenIndex)
-                        ElseIf Text.StartsWith("      STR_") And Text.Substring(6, 1) <> " " Then
+                        ElseIf Text.StartsWith("      STR_") AndAlso Text.Substring(6, 1) <> " " Then
                             ' Item lines are expected only while the sub-category is BASEITEMS.
                             ' Any other sub-category is reported, but the line is still parsed.
                             If Spielstand.Unterkategorie <> "BASEITEMS" Then
@@ -270,7 +270,7 @@ Partial Public Class Form1
                             AUSWERTUNG_BASISDATEN_UNTERKATEGORIE(Wert, -1) 'Zeilenverschiebung
 
 
-                        ElseIf Text.StartsWith("        ") And Text.Substring(8, 1) <> " " Then
+                        ElseIf Text.StartsWith("        ") AndAlso Text.Substring(8, 1) <> " " Then
                             Wert = Text.Substring(8)
                             AUSWERTUNG_BASISDATEN_UNTERKATEGORIE(Wert, -1) 'Zeilenverschiebung
 
@@ -304,7 +304,7 @@ Partial Public Class Form1
                                     Case_else_meldung("Form1 - AUSWERTUNG_SAVEFILE (1.5); Text: " & Text)
                             End Select
 
-                        ElseIf Text.StartsWith("          ") And Text.Substring(10, 1) <> " " Then
+                        ElseIf Text.StartsWith("          ") AndAlso Text.Substring(10, 1) <> " " Then
                             'Ansonsten
                             Select Case Spielstand.Unterkategorie2
 
@@ -344,7 +344,7 @@ Partial Public Class Form1
                             AUSWERTUNG_BASISDATEN_UNTERKATEGORIE2(Wert) 'Zeilenverschiebung
 
 
-                        ElseIf Text.StartsWith("            ") And Text.Substring(12, 1) <> " " Then
+                        ElseIf Text.StartsWith("            ") AndAlso Text.Substring(12, 1) <> " " Then
                             Select Case Spielstand.Unterkategorie2
                             '- base: STR_BASE_1
                                 Case "CRAFTWEAPONS"

@@ -475,8 +475,9 @@ Partial Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Living and workshop space of every base: the personnel and workshops of its finished
-    ''' facilities, as the rulesets of the save's version give them.
+    ''' Free living space and workshop space of every base: the personnel and workshops of its
+    ''' finished facilities, as the rulesets of the save's version give them, the personnel less
+    ''' its soldiers and its scientists and engineers, idle, at work or on their way to it.
     ''' </summary>
     Private Sub Basisraum_setzen()
         For Each Stand As Klasse_Spielstand In {Spielstand, Enhanced.SpielstandEnhanced}
@@ -492,6 +493,9 @@ Partial Public Class Form1
                         Basis.Werkstattraum += Regel.Workshops
                     End If
                 Next
+                Basis.Wohnraum -= Basis.Soldaten.Count(Function(S) S IsNot Nothing) + Basis.Forscher + Basis.Ingenieure
+                Basis.Wohnraum -= Basis.Forschungsprojekte.Sum(Function(F) If(F Is Nothing, 0, F.Assigned)) + Basis.Produktionen.Sum(Function(P) If(P Is Nothing, 0, P.Assigned))
+                Basis.Wohnraum -= Basis.Transfers.Sum(Function(T) If(T IsNot Nothing AndAlso (T.ItemID = "scientists" OrElse T.ItemID = "engineers"), T.ItemQty, 0))
             Next
         Next
     End Sub

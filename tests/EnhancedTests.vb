@@ -1,12 +1,15 @@
 Public Class EnhancedTests
 
     ''' <summary>
-    ''' Loads a fresh xcom1.sav and runs Aktion in the open Enhanced window.
+    ''' Loads a fresh xcom1.sav, its text first changed by Ändern where given, and runs Aktion in
+    ''' the open Enhanced window.
     ''' </summary>
-    Private Shared Sub MitXcom1(ByVal Aktion As Action, Optional ByVal Name As String = "xcom1.sav")
+    Private Shared Sub MitXcom1(ByVal Aktion As Action, Optional ByVal Name As String = "xcom1.sav", Optional ByVal Ändern As Func(Of String, String) = Nothing)
         AufUI(Sub()
                   ProgrammStarten()
-                  Laden(Name)
+                  Dim Datei As String = Spielstand(Name)
+                  If Ändern IsNot Nothing Then File.WriteAllText(Datei, Ändern(File.ReadAllText(Datei)))
+                  Fenster.Form1.Savefile_laden()
                   ImEnhanced(Aktion)
               End Sub)
     End Sub
@@ -153,13 +156,13 @@ Public Class EnhancedTests
                      Assert.Equal("    scientists: 7", Zeilen(Alpha.ForscherZeilenIndex))
                      Assert.Equal({8, 250, 7}, {Alpha.Forschungsprojekte(0).Assigned, Alpha.Forschungsprojekte(0).Spent, Alpha.Forscher})
 
-                     ' Free engineers: living space 100 on top of the 40 there are.
+                     ' Free engineers: 33 free places on top of the 40 there are.
                      Wählen("0-Ingenieure:")
                      Dim Personal = Feld(Of CustomUpDown)("CustomUpDown_Personal")
-                     Assert.Equal({140D, 40D}, {Personal.Maximum, Personal.Value})
+                     Assert.Equal({73D, 40D}, {Personal.Maximum, Personal.Value})
                      Personal.Value = 45
                      Assert.Equal("    engineers: 45", Zeilen(Alpha.IngenieureZeilenIndex))
-                     Assert.Equal({45, 95}, {Alpha.Ingenieure, Alpha.Wohnraum})
+                     Assert.Equal({45, 28}, {Alpha.Ingenieure, Alpha.Wohnraum})
                  End Sub)
     End Sub
 
@@ -183,28 +186,56 @@ Public Class EnhancedTests
                      Assert.Equal({"10", "190", "4", "true", "true", "35"}, {P.Assigned.ToString, P.Spent.ToString, P.Amount.ToString, P.Infinite, P.Sell, Alpha.Ingenieure.ToString})
                      ' 400 - 190 = 210 hours for 10 engineers: 21 hours.
                      Assert.Equal("0 / 21", E.TextBoxProductions_Remaining.Text)
+                     ' With no free engineers left the production still keeps its own 10.
+                     Wählen("0-Ingenieure:")
+                     Feld(Of CustomUpDown)("CustomUpDown_Personal").Value = 0
+                     Wählen("0-Produktion:0")
+                     Assert.Equal({10D, 10D}, {E.CustomUpDownProductionAssigned.Maximum, E.CustomUpDownProductionAssigned.Value})
                  End Sub)
     End Sub
 
     <Fact>
     Public Sub Produktion_deren_Zeit_den_ganzen_Auftrag_deckt_wird_auf_Ja_berichtigt()
+        MitXcom1(Sub()
+                     Dim Gesehen = Meldungen(Sub() Wählen("0-Produktion:0"), DialogResult.No)
+                     Assert.StartsWith("Error: The selected production contains invalid data", Assert.Single(Gesehen))
+                     Assert.False(E.TabControlBasisAuflistung.Enabled)
+                     Assert.Equal(320D, E.CustomUpDownProductionSpent.Maximum)
+                     Wählen("0-Item:0")
+                     Meldungen(Sub() Wählen("0-Produktion:0"), DialogResult.Yes)
+                     Assert.True(E.TabControlBasisAuflistung.Enabled)
+                     Assert.Equal(299, Alpha.Produktionen(0).Spent)
+                     Assert.Equal({200D, 299D, 299D}, {E.CustomUpDownProductionSpent.Minimum, E.CustomUpDownProductionSpent.Maximum, E.CustomUpDownProductionSpent.Value})
+                 End Sub, Ändern:=Function(Text) Text.Replace("        spent: 150", "        spent: 320"))
+    End Sub
+
+    <Fact>
+    Public Sub Spielstand_ohne_Basen_oeffnet_mit_leerem_Baum_und_nimmt_Ironman()
         AufUI(Sub()
                   ProgrammStarten()
+                  ' A tree and a general tab filled from another save come first.
+                  Laden("xcom1.sav")
+                  ImEnhanced(Sub() Assert.NotEqual(0, E.TreeView1.Nodes.Count))
                   Dim Datei As String = Spielstand("xcom1.sav")
-                  File.WriteAllText(Datei, File.ReadAllText(Datei).Replace("        spent: 150", "        spent: 320"))
+                  Dim Text As String = File.ReadAllText(Datei).Replace("difficulty: 2", "difficulty: 4")
+                  File.WriteAllText(Datei, Text.Remove(Text.IndexOf("bases:"), Text.IndexOf("ufos:") - Text.IndexOf("bases:")))
                   Fenster.Form1.Savefile_laden()
-                  ImEnhanced(Sub()
-                                 Dim Gesehen = Meldungen(Sub() Wählen("0-Produktion:0"), DialogResult.No)
-                                 Assert.StartsWith("Error: The selected production contains invalid data", Assert.Single(Gesehen))
-                                 Assert.False(E.TabControlBasisAuflistung.Enabled)
-                                 Assert.Equal(320D, E.CustomUpDownProductionSpent.Maximum)
-                                 Wählen("0-Item:0")
-                                 Meldungen(Sub() Wählen("0-Produktion:0"), DialogResult.Yes)
-                                 Assert.True(E.TabControlBasisAuflistung.Enabled)
-                                 Assert.Equal(299, Alpha.Produktionen(0).Spent)
-                                 Assert.Equal({200D, 299D, 299D}, {E.CustomUpDownProductionSpent.Minimum, E.CustomUpDownProductionSpent.Maximum, E.CustomUpDownProductionSpent.Value})
-                             End Sub)
+                  ImDialog(Function() E, Sub() Fenster.Form1.TS_EnhancedMode.PerformClick(),
+                           Sub()
+                               Assert.Equal({0D, 5D}, {E.TreeView1.Nodes.Count, E.CustomUpDownGeneralLevelSelect.Value})
+                               Assert.Empty(Meldungen(Sub() E.CheckBox_General_Option_IronMan.Checked = True))
+                               Assert.Contains("ironman: true", Zeilen)
+                           End Sub)
               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Produktion_ohne_Regel_bleibt_mit_ihren_Werten_gesperrt()
+        MitXcom1(Sub()
+                     Assert.StartsWith("Unexpected Error: ", Assert.Single(Meldungen(Sub() Wählen("0-Produktion:0"))))
+                     Assert.False(E.TabControlBasisAuflistung.Enabled)
+                     Assert.Equal({5D, 150D}, {E.CustomUpDownProductionAssigned.Value, E.CustomUpDownProductionSpent.Value})
+                 End Sub, Ändern:=Function(Text) Text.Replace("item: STR_MOTION_SCANNER", "item: STR_PLASMA_THING"))
     End Sub
 
     <Fact>
@@ -221,12 +252,12 @@ Public Class EnhancedTests
                      Assert.Equal({7, 2}, {Alpha.Transfers(0).ItemQty, Alpha.Transfers(0).hours})
                      Wählen("0-Transfer:1")
                      Assert.Equal({1D, 1D}, {Menge.Maximum, Menge.Value})
-                     ' Engineers: living space 100 plus these 5, less 2 soldiers, 5 + 5 assigned, 40 engineers and 10 scientists.
+                     ' Engineers: 33 free places plus these 5.
                      Wählen("0-Transfer:2")
-                     Assert.Equal(43D, Menge.Maximum)
+                     Assert.Equal(38D, Menge.Maximum)
                      Menge.Value = 8
                      Assert.Equal("        engineers: 8", Zeilen(Alpha.Transfers(2).TransferZeilenBeginn + 1))
-                     Assert.Equal({8, 97}, {Alpha.Transfers(2).ItemQty, Alpha.Wohnraum})
+                     Assert.Equal({8, 30}, {Alpha.Transfers(2).ItemQty, Alpha.Wohnraum})
 
                      Wählen("0-Gebäude:3")
                      Dim Bauzeit = Feld(Of CustomUpDown)("CustomUpDown_Gebäude_Buildtime")

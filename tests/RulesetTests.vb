@@ -38,9 +38,11 @@ Public Class RulesetTests
         AufUI(Sub()
                   ProgrammStarten()
                   Laden("xcom1.sav")
-                  ' The third living quarters are still being built and count for nothing.
+                  ' The third living quarters are still being built and count for nothing. Alpha's 100
+                  ' places hold 2 soldiers, 10 + 40 idle staff, 5 + 5 at work and 5 engineers on
+                  ' their way; Beta's 50 hold 5 scientists.
                   For Each Stand In {Fenster.Form1.Spielstand, Fenster.Enhanced.SpielstandEnhanced}
-                      Assert.Equal({100, 50}, Stand.basis.Select(Function(B) B.Wohnraum))
+                      Assert.Equal({33, 45}, Stand.basis.Select(Function(B) B.Wohnraum))
                       Assert.Equal({50, 0}, Stand.basis.Select(Function(B) B.Werkstattraum))
                   Next
               End Sub)
