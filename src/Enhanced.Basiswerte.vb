@@ -23,15 +23,15 @@ Partial Public Class Enhanced
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
                     'ZeilenIndex abrufen
-                    Dim Index1 As Integer = SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).ZeileForschungsBeginn
+                    Dim ZeileStart As Integer = SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).ZeileForschungsBeginn
                     'Zeilen Index ermitteln
-                    Dim Index2 As Integer = IndexErmittelnEQUAL("        assigned: " & SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).Assigned, False, Index1, 4)
+                    Dim Index As Integer = IndexErmittelnEQUAL("        assigned: " & SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).Assigned, False, ZeileStart, 4)
                     ' The same key can appear as a list entry with a leading "- ", so the indented
                     ' form is tried first and the list form second.
-                    If Index2 = -1 Then
-                        Index2 = IndexErmittelnEQUAL("      - assigned: " & SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).Assigned, True, Index1, 4)
+                    If Index = -1 Then
+                        Index = IndexErmittelnEQUAL("      - assigned: " & SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).Assigned, True, ZeileStart, 4)
                     End If
-                    If Index2 <> -1 Then
+                    If Index <> -1 Then
                         ' This must be computed before Assigned is overwritten, because it uses
                         ' the old assigned count. Example: 5 assigned, 10 free and a new value of
                         ' 8 gives 5 + 10 - 8 = 7 free.
@@ -39,22 +39,22 @@ Partial Public Class Enhanced
                             - CInt(CustomUpDownResearchAssigend.Value)
 
                         'Wert manipulieren
-                        Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                        DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile,
+                        Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                        DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key,
                             CustomUpDownResearchAssigend.Value.ToString)
                         ' From here on the model holds the new value, so the next search for the
                         ' assigned line uses the new number.
                         SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).Assigned = CustomUpDownResearchAssigend.Value
 
                         'jetzt noch die freien Forscher aktualisieren
-                        Index1 = SpielstandEnhanced.basis(BasisIndex).ForscherZeilenIndex
+                        ZeileStart = SpielstandEnhanced.basis(BasisIndex).ForscherZeilenIndex
                         ' The search uses the old free count still held in the model. Forscher is
                         ' replaced only after the line is written.
-                        Dim Index3 As Integer = IndexErmittelnEQUAL("    scientists: " & SpielstandEnhanced.basis(BasisIndex).Forscher, False, Index1, 0)
-                        If Index3 <> -1 Then
+                        Dim IndexForscher As Integer = IndexErmittelnEQUAL("    scientists: " & SpielstandEnhanced.basis(BasisIndex).Forscher, False, ZeileStart, 0)
+                        If IndexForscher <> -1 Then
                             'Wert manipulieren
-                            Zeile = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index3))
-                            DateiinhaltSavefileEditedEnhanced.Item(Index3) = Form1.WertManipulieren(Zeile, Scientists.ToString)
+                            Key = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(IndexForscher))
+                            DateiinhaltSavefileEditedEnhanced.Item(IndexForscher) = Form1.WertManipulieren(Key, Scientists.ToString)
                             SpielstandEnhanced.basis(BasisIndex).Forscher = Scientists
                         Else
                             MessageBox.Show(Form1.Sprache.InformDev & vbNewLine & "Enhanced: CustomUpDownResearchAssigend: Index2 = -1", Form1.Sprache.UnexpectedError, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -75,16 +75,16 @@ Partial Public Class Enhanced
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
                     'ZeilenIndex abrufen
-                    Dim Index1 As Integer = SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).ZeileForschungsBeginn
+                    Dim ZeileStart As Integer = SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).ZeileForschungsBeginn
                     'Zeilen Index ermitteln
-                    Dim Index2 As Integer = IndexErmittelnEQUAL("        spent: " & SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).Spent, False, Index1, 4)
-                    If Index2 = -1 Then
-                        Index2 = IndexErmittelnEQUAL("      - spent: " & SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).Spent, True, Index1, 4)
+                    Dim Index As Integer = IndexErmittelnEQUAL("        spent: " & SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).Spent, False, ZeileStart, 4)
+                    If Index = -1 Then
+                        Index = IndexErmittelnEQUAL("      - spent: " & SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).Spent, True, ZeileStart, 4)
                     End If
-                    If Index2 <> -1 Then
+                    If Index <> -1 Then
                         'Wert manipulieren
-                        Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                        DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile,
+                        Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                        DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key,
                             CustomUpDownResearchSpent.Value.ToString)
                         SpielstandEnhanced.basis(BasisIndex).Forschungsprojekte(ForschungsIndex).Spent = CustomUpDownResearchSpent.Value
 
@@ -106,13 +106,13 @@ Partial Public Class Enhanced
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
                     'ZeilenIndex abrufen
-                    Dim Index1 As Integer = SpielstandEnhanced.basis(BasisIndex).Items(ItemIndex).ZeileItemBeginn
+                    Dim ZeileStart As Integer = SpielstandEnhanced.basis(BasisIndex).Items(ItemIndex).ZeileItemBeginn
                     'Zeilen Index ermitteln
-                    Dim Index2 As Integer = IndexErmittelnEQUAL("      " & SpielstandEnhanced.basis(BasisIndex).Items(ItemIndex).Name & ": " & SpielstandEnhanced.basis(BasisIndex).Items(ItemIndex).Anzahl, True, Index1, 0)
-                    If Index2 <> -1 Then
+                    Dim Index As Integer = IndexErmittelnEQUAL("      " & SpielstandEnhanced.basis(BasisIndex).Items(ItemIndex).Name & ": " & SpielstandEnhanced.basis(BasisIndex).Items(ItemIndex).Anzahl, True, ZeileStart, 0)
+                    If Index <> -1 Then
                         'Wert manipulieren
-                        Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                        DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile,
+                        Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                        DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key,
                             CustomUpDownItemsStored.Value.ToString)
                         SpielstandEnhanced.basis(BasisIndex).Items(ItemIndex).Anzahl = CustomUpDownItemsStored.Value
                     Else
@@ -133,28 +133,28 @@ Partial Public Class Enhanced
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
                     'ZeilenIndex abrufen
-                    Dim Index1 As Integer = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn
+                    Dim ZeileStart As Integer = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn
                     'Zeilen Index ermitteln
-                    Dim Index2 As Integer = IndexErmittelnEQUAL("        assigned: " & SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Assigned, True, Index1, 5)
+                    Dim Index As Integer = IndexErmittelnEQUAL("        assigned: " & SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Assigned, True, ZeileStart, 5)
                     ' Engineers uses the old Assigned, so it is computed before the model changes.
                     ' Example: 3 assigned, 4 free and a new value of 6 gives 3 + 4 - 6 = 1 free.
-                    If Index2 <> -1 Then
+                    If Index <> -1 Then
                         'Freie Ingenieure ermitteln
                         Dim Engineers As Integer = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Assigned + SpielstandEnhanced.basis(BasisIndex).Ingenieure _
                             - CInt(CustomUpDownProductionAssigned.Value)
                         'Wert manipulieren
-                        Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                        DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile,
+                        Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                        DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key,
                             CustomUpDownProductionAssigned.Value.ToString)
                         SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Assigned = CustomUpDownProductionAssigned.Value
 
                         'jetzt noch die freien Ingenieure aktualisieren
-                        Index1 = SpielstandEnhanced.basis(BasisIndex).IngenieureZeilenIndex
-                        Dim Index3 As Integer = IndexErmittelnEQUAL("    engineers: " & SpielstandEnhanced.basis(BasisIndex).Ingenieure, False, Index1, 0)
-                        If Index3 <> -1 Then
+                        ZeileStart = SpielstandEnhanced.basis(BasisIndex).IngenieureZeilenIndex
+                        Dim IndexIngenieure As Integer = IndexErmittelnEQUAL("    engineers: " & SpielstandEnhanced.basis(BasisIndex).Ingenieure, False, ZeileStart, 0)
+                        If IndexIngenieure <> -1 Then
                             'Wert manipulieren
-                            Zeile = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index3))
-                            DateiinhaltSavefileEditedEnhanced.Item(Index3) = Form1.WertManipulieren(Zeile, Engineers.ToString)
+                            Key = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(IndexIngenieure))
+                            DateiinhaltSavefileEditedEnhanced.Item(IndexIngenieure) = Form1.WertManipulieren(Key, Engineers.ToString)
                             SpielstandEnhanced.basis(BasisIndex).Ingenieure = Engineers
                         Else
                             MessageBox.Show(Form1.Sprache.InformDev & vbNewLine & "Enhanced: CustomUpDownProductionAssigned: Index2 = -1", Form1.Sprache.UnexpectedError, MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -175,13 +175,13 @@ Partial Public Class Enhanced
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
                     'ZeilenIndex abrufen
-                    Dim Index1 As Integer = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn
+                    Dim ZeileStart As Integer = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn
                     'Zeilen Index ermitteln
-                    Dim Index2 As Integer = IndexErmittelnEQUAL("        spent: " & SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Spent, True, Index1, 5)
-                    If Index2 <> -1 Then
+                    Dim Index As Integer = IndexErmittelnEQUAL("        spent: " & SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Spent, True, ZeileStart, 5)
+                    If Index <> -1 Then
                         'Wert manipulieren
-                        Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                        DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile,
+                        Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                        DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key,
                             CustomUpDownProductionSpent.Value.ToString)
                         SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Spent = CustomUpDownProductionSpent.Value
                     Else
@@ -200,13 +200,13 @@ Partial Public Class Enhanced
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
                     'ZeilenIndex abrufen
-                    Dim Index1 As Integer = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn
+                    Dim ZeileStart As Integer = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn
                     'Zeilen Index ermitteln
-                    Dim Index2 As Integer = IndexErmittelnEQUAL("        amount: " & SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Amount, True, Index1, 5)
-                    If Index2 <> -1 Then
+                    Dim Index As Integer = IndexErmittelnEQUAL("        amount: " & SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Amount, True, ZeileStart, 5)
+                    If Index <> -1 Then
                         'Wert manipulieren
-                        Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                        DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile,
+                        Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                        DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key,
                             CustomUpDownProductionsAmount.Value.ToString)
                         SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Amount = CustomUpDownProductionsAmount.Value
                     Else
@@ -229,13 +229,13 @@ Partial Public Class Enhanced
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
                     'ZeilenIndex abrufen
-                    Dim Index1 As Integer = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn
+                    Dim ZeileStart As Integer = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn
                     'Zeilen Index ermitteln
-                    Dim Index2 As Integer = IndexErmittelnEQUAL("        infinite: " & SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Infinite, True, Index1, 5)
-                    If Index2 <> -1 Then
+                    Dim Index As Integer = IndexErmittelnEQUAL("        infinite: " & SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Infinite, True, ZeileStart, 5)
+                    If Index <> -1 Then
                         'Wert manipulieren
-                        Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                        DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile,
+                        Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                        DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key,
                             CheckBoxProductionsInfinite.Checked.ToString.ToLower)
                         SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Infinite = CheckBoxProductionsInfinite.Checked.ToString.ToLower
                     Else
@@ -252,34 +252,34 @@ Partial Public Class Enhanced
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
                     'ZeilenIndex abrufen
-                    Dim Index1 As Integer = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn
+                    Dim ZeileStart As Integer = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn
                     'Zeilen Index ermitteln
-                    Dim Index2 As Integer = 0
+                    Dim Index As Integer = 0
                     ' The search text is fixed to the stored flag, so the model's Sell must hold
                     ' exactly "true" for the first branch to match. Any other value searches for
                     ' the false line.
                     If SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Sell = "true" Then
-                        Index2 = IndexErmittelnEQUAL("        sell: true", False, Index1, 5)
+                        Index = IndexErmittelnEQUAL("        sell: true", False, ZeileStart, 5)
                     Else
-                        Index2 = IndexErmittelnEQUAL("        sell: false", False, Index1, 5)
+                        Index = IndexErmittelnEQUAL("        sell: false", False, ZeileStart, 5)
                     End If
-                    If Index2 <> -1 Then
+                    If Index <> -1 Then
                         'Wert manipulieren
-                        Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                        DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile,
+                        Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                        DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key,
                             CheckBoxProductionsSell.Checked.ToString.ToLower)
                         SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Sell = CheckBoxProductionsSell.Checked.ToString.ToLower
                     Else
                         'Zeile einfügen, da sie aufgrund diverser Änderungen fehlt
-                        Index2 = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn + 1
+                        Index = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).ZeileProduktionsBeginn + 1
                         ' When no sell line is found, one is created directly after the
                         ' production's first line.
-                        DateiinhaltSavefileEditedEnhanced.Insert(Index2, "        sell: " & CheckBoxProductionsSell.Checked.ToString.ToLower)
+                        DateiinhaltSavefileEditedEnhanced.Insert(Index, "        sell: " & CheckBoxProductionsSell.Checked.ToString.ToLower)
                         SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Sell = CheckBoxProductionsSell.Checked.ToString.ToLower
                         ' The insert moves every later line down by one, so stored line numbers
-                        ' past Index2 no longer match the list. This call is passed the insert
+                        ' past Index no longer match the list. This call is passed the insert
                         ' position and a shift of 1.
-                        ZeilenIndexAktualisieren(Index2, 1)
+                        ZeilenIndexAktualisieren(Index, 1)
                     End If
                 End If
             End If
@@ -293,8 +293,8 @@ Partial Public Class Enhanced
         If form_Load = False Then
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
-                    Dim Index1, Index2, Differenz As Integer
-                    Index1 = 0 : Index2 = 0 : Differenz = 0
+                    Dim ZeileStart, Index, Differenz As Integer
+                    ZeileStart = 0 : Index = 0 : Differenz = 0
                     ' Differenz is new staff minus old staff and is taken from the model before it
                     ' changes. Living space moves the other way: raising scientists from 10 to 14
                     ' gives Differenz 4 and lowers Wohnraum by 4. Wohnraum changes only in the
@@ -303,13 +303,13 @@ Partial Public Class Enhanced
                         'Differenzberechnung
                         Differenz = CInt(CustomUpDown_Personal.Value) - SpielstandEnhanced.basis(BasisIndex).Forscher
                         'Index ermitteln
-                        Index1 = SpielstandEnhanced.basis(BasisIndex).ForscherZeilenIndex
+                        ZeileStart = SpielstandEnhanced.basis(BasisIndex).ForscherZeilenIndex
                         'Zeile ermitteln
-                        Index2 = IndexErmittelnEQUAL("    scientists: " & SpielstandEnhanced.basis(BasisIndex).Forscher, True, Index1, 0)
-                        If Index2 <> -1 Then
+                        Index = IndexErmittelnEQUAL("    scientists: " & SpielstandEnhanced.basis(BasisIndex).Forscher, True, ZeileStart, 0)
+                        If Index <> -1 Then
                             'Wert manipulieren
-                            Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                            DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile, CustomUpDown_Personal.Value.ToString)
+                            Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                            DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key, CustomUpDown_Personal.Value.ToString)
                             'PersonalZahl updaten
                             SpielstandEnhanced.basis(BasisIndex).Forscher = CustomUpDown_Personal.Value
                             'Wohnraum updaten
@@ -323,13 +323,13 @@ Partial Public Class Enhanced
                         'Differenzberechnung
                         Differenz = CInt(CustomUpDown_Personal.Value) - SpielstandEnhanced.basis(BasisIndex).Ingenieure
                         'Index ermitteln
-                        Index1 = SpielstandEnhanced.basis(BasisIndex).IngenieureZeilenIndex
+                        ZeileStart = SpielstandEnhanced.basis(BasisIndex).IngenieureZeilenIndex
                         'Zeile ermitteln
-                        Index2 = IndexErmittelnEQUAL("    engineers: " & SpielstandEnhanced.basis(BasisIndex).Ingenieure, True, Index1, 0)
-                        If Index2 <> -1 Then
+                        Index = IndexErmittelnEQUAL("    engineers: " & SpielstandEnhanced.basis(BasisIndex).Ingenieure, True, ZeileStart, 0)
+                        If Index <> -1 Then
                             'Wert manipulieren
-                            Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                            DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile, CustomUpDown_Personal.Value.ToString)
+                            Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                            DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key, CustomUpDown_Personal.Value.ToString)
                             'PersonalZahl updaten
                             SpielstandEnhanced.basis(BasisIndex).Ingenieure = CustomUpDown_Personal.Value
                             'Wohnraum updaten
@@ -354,18 +354,18 @@ Partial Public Class Enhanced
         If form_Load = False Then
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
-                    Dim Index1, Index2 As Integer
+                    Dim ZeileStart, Index As Integer
                     'ZeilenIndex abrufen
-                    Index1 = SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).TransferZeilenBeginn
+                    ZeileStart = SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).TransferZeilenBeginn
                     'Zeilen Index ermitteln
-                    Index2 = IndexErmittelnEQUAL("      - hours: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).hours, False, Index1, 0)
-                    If Index2 = -1 Then
-                        Index2 = IndexErmittelnEQUAL("        hours: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).hours, True, Index1, 0)
+                    Index = IndexErmittelnEQUAL("      - hours: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).hours, False, ZeileStart, 0)
+                    If Index = -1 Then
+                        Index = IndexErmittelnEQUAL("        hours: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).hours, True, ZeileStart, 0)
                     End If
-                    If Index2 <> -1 Then
+                    If Index <> -1 Then
                         'Wert manipulieren
-                        Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                        DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile,
+                        Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                        DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key,
                             CustomUpDownTransfersDeliveryTime.Value.ToString)
                         SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).hours = CustomUpDownTransfersDeliveryTime.Value
                     Else
@@ -385,37 +385,37 @@ Partial Public Class Enhanced
         If form_Load = False Then
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
-                    Dim Index1, Index2, Differenz As Integer
+                    Dim ZeileStart, Index, Differenz As Integer
                     'ZeilenIndex abrufen
-                    Index1 = SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).TransferZeilenBeginn
+                    ZeileStart = SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).TransferZeilenBeginn
                     'Zeilen Index ermitteln
-                    Index2 = 0 : Differenz = 0
+                    Index = 0 : Differenz = 0
                     Select Case SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemID
                         Case "scientists"
                             Differenz = CInt(CustomUpDown_transfersQuantity.Value) - SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty
-                            Index2 = IndexErmittelnEQUAL("        scientists: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, False, Index1, 1)
+                            Index = IndexErmittelnEQUAL("        scientists: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, False, ZeileStart, 1)
                         Case "engineers"
                             Differenz = CInt(CustomUpDown_transfersQuantity.Value) - SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty
-                            Index2 = IndexErmittelnEQUAL("        engineers: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, False, Index1, 1)
+                            Index = IndexErmittelnEQUAL("        engineers: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, False, ZeileStart, 1)
                         ' Differenz stays 0 here, so item transfers never change living space.
                         Case Else 'kann ja auch Geräte und Waffen betreffen
-                            Index2 = IndexErmittelnEQUAL("        itemQty: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, False, Index1, 2)
+                            Index = IndexErmittelnEQUAL("        itemQty: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, False, ZeileStart, 2)
                     End Select
                     ' Second try, using the list-entry form of the same key.
-                    If Index2 = -1 Then
+                    If Index = -1 Then
                         Select Case SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemID
                             Case "scientists"
-                                Index2 = IndexErmittelnEQUAL("      - scientists: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, True, Index1, 1)
+                                Index = IndexErmittelnEQUAL("      - scientists: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, True, ZeileStart, 1)
                             Case "engineers"
-                                Index2 = IndexErmittelnEQUAL("      - engineers: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, True, Index1, 1)
+                                Index = IndexErmittelnEQUAL("      - engineers: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, True, ZeileStart, 1)
                             Case Else 'kann ja auch Geräte und Waffen betreffen
-                                Index2 = IndexErmittelnEQUAL("      - itemQty: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, True, Index1, 2)
+                                Index = IndexErmittelnEQUAL("      - itemQty: " & SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty, True, ZeileStart, 2)
                         End Select
                     End If
-                    If Index2 <> -1 Then
+                    If Index <> -1 Then
                         'Wert manipulieren
-                        Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                        DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile,
+                        Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                        DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key,
                             CustomUpDown_transfersQuantity.Value.ToString)
                         SpielstandEnhanced.basis(BasisIndex).Transfers(TransferIndex).ItemQty = CustomUpDown_transfersQuantity.Value
                         'wohnraum updaten sofern nötig
@@ -444,16 +444,16 @@ Partial Public Class Enhanced
             If Form1.Savefile_eingelesen Then
                 If SubIndex <> -1 Then
                     'ZeilenIndex abrufen
-                    Dim Index1 As Integer = SpielstandEnhanced.basis(BasisIndex).Gebäude(GebäudeIndex).Zeilenbeginn
+                    Dim ZeileStart As Integer = SpielstandEnhanced.basis(BasisIndex).Gebäude(GebäudeIndex).Zeilenbeginn
                     'Zeilen Index ermitteln
-                    Dim Index2 As Integer = IndexErmittelnEQUAL("      - buildTime: " & SpielstandEnhanced.basis(BasisIndex).Gebäude(GebäudeIndex).Buildtime, False, Index1, 3)
-                    If Index2 = -1 Then
-                        Index2 = IndexErmittelnEQUAL("        buildTime: " & SpielstandEnhanced.basis(BasisIndex).Gebäude(GebäudeIndex).Buildtime, True, Index1, 3)
+                    Dim Index As Integer = IndexErmittelnEQUAL("      - buildTime: " & SpielstandEnhanced.basis(BasisIndex).Gebäude(GebäudeIndex).Buildtime, False, ZeileStart, 3)
+                    If Index = -1 Then
+                        Index = IndexErmittelnEQUAL("        buildTime: " & SpielstandEnhanced.basis(BasisIndex).Gebäude(GebäudeIndex).Buildtime, True, ZeileStart, 3)
                     End If
-                    If Index2 <> -1 Then
+                    If Index <> -1 Then
                         'Wert manipulieren
-                        Dim Zeile As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index2))
-                        DateiinhaltSavefileEditedEnhanced.Item(Index2) = Form1.WertManipulieren(Zeile,
+                        Dim Key As String = Form1.ZeilenKategorieErmitteln(DateiinhaltSavefileEditedEnhanced.Item(Index))
+                        DateiinhaltSavefileEditedEnhanced.Item(Index) = Form1.WertManipulieren(Key,
                             CustomUpDown_Gebäude_Buildtime.Value.ToString)
                         SpielstandEnhanced.basis(BasisIndex).Gebäude(GebäudeIndex).Buildtime = CustomUpDown_Gebäude_Buildtime.Value
                     Else

@@ -154,7 +154,7 @@ Partial Public Class Enhanced
                 TreeviewNodesBenennen((BasisIndex - 1).ToString, BasisIndex)
 
                 'Soldatengruppe hinzufügen
-                Select Case SpielstandEnhanced.int_XCOM1_Version
+                Select Case SpielstandEnhanced.int_XCOM_Version
                     Case 1
                         If Not Basis.Soldaten(0) Is Nothing Then
                             Me.TreeView1.Nodes(BasisIndex).Nodes.Add(Form1.Sprache.Soldiers)

@@ -16,7 +16,7 @@ Partial Public Class Enhanced
 
             ' The resource name is built as "XCOM<version>_MAN_", then the armor code, then M or
             ' F, then the look. Version 1, personal armor, female and look 2 give "XCOM1_MAN_1F2".
-            Bildbezeichnung = "XCOM" + SpielstandEnhanced.int_XCOM1_Version.ToString + "_MAN_"
+            Bildbezeichnung = "XCOM" + SpielstandEnhanced.int_XCOM_Version.ToString + "_MAN_"
 
             If ComboBoxSoldierArmor.SelectedItem Is Nothing Then
                 PictureBox_Soldier.Image = Nothing
@@ -33,12 +33,12 @@ Partial Public Class Enhanced
                     Bildbezeichnung = Bildbezeichnung + "1"
                 Case Form1.Übersetzung("STR_POWER_SUIT_UC"), Form1.Übersetzung("STR_ION_ARMOR_UC")
                     Bildbezeichnung = Bildbezeichnung + "2"
-                    If SpielstandEnhanced.int_XCOM1_Version = 1 AndAlso SpielstandEnhanced.FinalModPack = False Then
+                    If SpielstandEnhanced.int_XCOM_Version = 1 AndAlso SpielstandEnhanced.FinalModPack = False Then
                         BildVariante = True
                     End If
                 Case Form1.Übersetzung("STR_FLYING_SUIT_UC"), Form1.Übersetzung("STR_MAGNETIC_ION_ARMOR_UC")
                     Bildbezeichnung = Bildbezeichnung + "3"
-                    If SpielstandEnhanced.int_XCOM1_Version = 1 AndAlso SpielstandEnhanced.FinalModPack = False Then
+                    If SpielstandEnhanced.int_XCOM_Version = 1 AndAlso SpielstandEnhanced.FinalModPack = False Then
                         BildVariante = True
                     End If
                 Case Form1.Übersetzung("STR_STORMTROOPER_ARMOR_UC")
@@ -133,7 +133,7 @@ Partial Public Class Enhanced
         ' the array by one.
         ReDim Rüstung(0)
         For R As Integer = 0 To Form1.Rulesets.Length - 1
-            If Form1.Rulesets(R).Kategorie = "armors" AndAlso Form1.Rulesets(R).XCOM_Version = SpielstandEnhanced.int_XCOM1_Version Then
+            If Form1.Rulesets(R).Kategorie = "armors" AndAlso Form1.Rulesets(R).XCOM_Version = SpielstandEnhanced.int_XCOM_Version Then
 
                 If Rüstung(Rüstung.Length - 1) IsNot Nothing Then ReDim Preserve Rüstung(Rüstung.Length)
                 Rüstung(Rüstung.Length - 1) = New Klasse_Rüstung
@@ -185,7 +185,7 @@ Partial Public Class Enhanced
         If CraftHasWeapon Then
             ReDim Raumschiffwaffe(0)
             For W As Integer = 0 To Form1.Rulesets.Length - 1
-                If Form1.Rulesets(W).Kategorie = "craftWeapons" AndAlso Form1.Rulesets(W).XCOM_Version = SpielstandEnhanced.int_XCOM1_Version Then
+                If Form1.Rulesets(W).Kategorie = "craftWeapons" AndAlso Form1.Rulesets(W).XCOM_Version = SpielstandEnhanced.int_XCOM_Version Then
 
                     If Raumschiffwaffe(Raumschiffwaffe.Length - 1) IsNot Nothing Then ReDim Preserve Raumschiffwaffe(Raumschiffwaffe.Length)
                     Raumschiffwaffe(Raumschiffwaffe.Length - 1) = New Klasse_Raumschiffwaffe
@@ -232,7 +232,7 @@ Partial Public Class Enhanced
 
         For R As Integer = 0 To Form1.Rulesets.Length - 1
             'ONLY FOR CONTROLS
-            If Form1.Rulesets(R).Name = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Item AndAlso Form1.Rulesets(R).XCOM_Version = SpielstandEnhanced.int_XCOM1_Version Then
+            If Form1.Rulesets(R).Name = SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Item AndAlso Form1.Rulesets(R).XCOM_Version = SpielstandEnhanced.int_XCOM_Version Then
                 Return R
             End If
         Next
@@ -241,9 +241,9 @@ Partial Public Class Enhanced
         Return -1
     End Function
 
-    Private Function ProduktionenBerechnungen(Item As String) As Integer
+    Private Function ProduktionenBerechnungen(Berechnung As String) As Integer
 
-        Select Case Item
+        Select Case Berechnung
             Case "Check"
                 Dim Projektkosten As Integer = Form1.Rulesets(IndexProduktionErmitteln()).Value
                 ' -1 means Spent already covers every ordered unit. With cost 100 and Amount 3,
@@ -268,7 +268,7 @@ Partial Public Class Enhanced
                 WerkstattraumVerfügbar = SpielstandEnhanced.basis(BasisIndex).Werkstattraum
                 For P As Integer = 0 To SpielstandEnhanced.basis(BasisIndex).Produktionen.Length - 1
                     For R As Integer = 0 To Form1.Rulesets.Length - 1
-                        If Form1.Rulesets(R).Name = SpielstandEnhanced.basis(BasisIndex).Produktionen(P).Item AndAlso Form1.Rulesets(R).XCOM_Version = SpielstandEnhanced.int_XCOM1_Version Then
+                        If Form1.Rulesets(R).Name = SpielstandEnhanced.basis(BasisIndex).Produktionen(P).Item AndAlso Form1.Rulesets(R).XCOM_Version = SpielstandEnhanced.int_XCOM_Version Then
                             WerkstattraumVerfügbar -= Form1.Rulesets(R).Space 'Mehrere Produktionen eines Produktes
                             WerkstattraumVerfügbar -= SpielstandEnhanced.basis(BasisIndex).Produktionen(P).Assigned
                         End If
@@ -326,20 +326,20 @@ Partial Public Class Enhanced
                     ' Remaining work is cost times Amount minus Spent. It is divided by Assigned
                     ' and rounded up, then split into blocks of 24. For example, cost 100, Amount
                     ' 3, Spent 50 and Assigned 5 give 250 / 5 = 50, which is shown as "2 / 2".
-                    Dim TextRemaining As Integer = Form1.Rulesets(IndexProduktionErmitteln()).Value * SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Amount - SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Spent
-                    TextRemaining = CInt(Math.Ceiling(TextRemaining / SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Assigned))
-                    Dim Monate As Integer = 0
+                    Dim Stunden As Integer = Form1.Rulesets(IndexProduktionErmitteln()).Value * SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Amount - SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Spent
+                    Stunden = CInt(Math.Ceiling(Stunden / SpielstandEnhanced.basis(BasisIndex).Produktionen(ProduktionIndex).Assigned))
+                    Dim Tage As Integer = 0
                     ' The loop stops at 24 or less, so the remainder stays in 1..24 when work is
                     ' left. An exact 48 shows "1 / 24", not "2 / 0".
-                    Do Until TextRemaining <= 24
-                        TextRemaining -= 24
-                        Monate += 1
+                    Do Until Stunden <= 24
+                        Stunden -= 24
+                        Tage += 1
                     Loop
-                    TextBoxProductions_Remaining.Text = Monate.ToString + " / " + TextRemaining.ToString
+                    TextBoxProductions_Remaining.Text = Tage.ToString + " / " + Stunden.ToString
                     Return 0
                 End If
             Case Else
-                MessageBox.Show(Form1.Sprache.InformDev + vbNewLine + "Enhanced: ProduktionenBerechnungen: case else: " + Item, Form1.Sprache.UnexpectedError, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show(Form1.Sprache.InformDev + vbNewLine + "Enhanced: ProduktionenBerechnungen: case else: " + Berechnung, Form1.Sprache.UnexpectedError, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return -1
         End Select
     End Function

@@ -319,15 +319,15 @@ Partial Public Class Enhanced
         If form_Load = False Then
             If Form1.Savefile_eingelesen = True Then
                 If Not SubIndex = -1 Then
-                    Dim ZeilenIndexSolditStart As Integer = SpielstandEnhanced.basis(BasisIndex).Soldaten(SoldatenIndex).ZeileSoldatenBeginn
+                    Dim ZeilenindexSoldatenstart As Integer = SpielstandEnhanced.basis(BasisIndex).Soldaten(SoldatenIndex).ZeileSoldatenBeginn
                     Dim ZeilenIndex As Integer
                     ' The indented form is tried first. The "      - " form, used when name is the
                     ' first key of the list item, is tried second. Both searches start at the
                     ' soldier's first line.
-                    ZeilenIndex = IndexErmittelnEQUAL("        name: " & SpielstandEnhanced.basis(BasisIndex).Soldaten(SoldatenIndex).Name, False, ZeilenIndexSolditStart, -1)
+                    ZeilenIndex = IndexErmittelnEQUAL("        name: " & SpielstandEnhanced.basis(BasisIndex).Soldaten(SoldatenIndex).Name, False, ZeilenindexSoldatenstart, -1)
 
                     If ZeilenIndex = -1 Then
-                        ZeilenIndex = IndexErmittelnEQUAL("      - name: " & SpielstandEnhanced.basis(BasisIndex).Soldaten(SoldatenIndex).Name, True, ZeilenIndexSolditStart, -1)
+                        ZeilenIndex = IndexErmittelnEQUAL("      - name: " & SpielstandEnhanced.basis(BasisIndex).Soldaten(SoldatenIndex).Name, True, ZeilenindexSoldatenstart, -1)
                     End If
 
                     If Not ZeilenIndex = -1 Then

@@ -271,7 +271,7 @@ Partial Public Class Enhanced
     ''' </summary>
     Private Function GetMaxAmmo(ByVal Weapon As String) As Integer
         For n = 0 To Form1.Rulesets.Length - 1
-            If Form1.Rulesets(n).Name = Weapon AndAlso Form1.Rulesets(n).XCOM_Version = SpielstandEnhanced.int_XCOM1_Version Then Return Form1.Rulesets(n).Value
+            If Form1.Rulesets(n).Name = Weapon AndAlso Form1.Rulesets(n).XCOM_Version = SpielstandEnhanced.int_XCOM_Version Then Return Form1.Rulesets(n).Value
 
         Next n
         Return -1
@@ -282,7 +282,7 @@ Partial Public Class Enhanced
     ''' </summary>
     Private Function GetMaxFuel(ByVal Craft As String, ByVal MaxFuel As Integer) As Integer
         For n = 0 To Form1.Rulesets.Length - 1
-            If Form1.Rulesets(n).Name = Craft AndAlso Form1.Rulesets(n).XCOM_Version = SpielstandEnhanced.int_XCOM1_Version Then Return Form1.Rulesets(n).Value
+            If Form1.Rulesets(n).Name = Craft AndAlso Form1.Rulesets(n).XCOM_Version = SpielstandEnhanced.int_XCOM_Version Then Return Form1.Rulesets(n).Value
 
         Next n
         Return MaxFuel

@@ -2,44 +2,44 @@ Partial Public Class Enhanced
     Inherits System.Windows.Forms.Form
 
     Private Sub TabSelektieren(ByVal Kat As String)
-        Dim int_XY As Integer = 0
+        Dim SeitenIndex As Integer = 0
         ' The page at index 0 is removed and the page for the chosen category is added back, so
-        ' one detail page is shown at a time. An unknown category leaves int_XY at 0 and adds
+        ' one detail page is shown at a time. An unknown category leaves SeitenIndex at 0 and adds
         ' TPage(0).
         TabControlBasisAuflistung.TabPages.RemoveAt(0)
         Select Case Kat
             Case "Soldat"
-                int_XY = 1
+                SeitenIndex = 1
                 SoldatenIndex = SubIndex
                 TabSoldatAnzeigen()
 
             Case "Schiff"
-                int_XY = 2
+                SeitenIndex = 2
                 RaumschiffIndex = SubIndex
                 TabRaumschiffAnzeigen()
 
             Case "Item"
-                int_XY = 6
+                SeitenIndex = 6
                 ItemIndex = SubIndex
                 TabGegenständeAnzeigen()
 
             Case "Produktion"
-                int_XY = 4
+                SeitenIndex = 4
                 ProduktionIndex = SubIndex
                 TabProduktionenAnzeigen()
 
             Case "Forschungsprojekt"
-                int_XY = 3
+                SeitenIndex = 3
                 ForschungsIndex = SubIndex
                 TabForschungAnzeigen()
 
             Case "Transfer"
-                int_XY = 5
+                SeitenIndex = 5
                 TransferIndex = SubIndex
                 TabTransfersAnzeigen()
 
             Case "Gebäude"
-                int_XY = 7
+                SeitenIndex = 7
                 GebäudeIndex = SubIndex
                 TabGebäudeAnzeigen()
 
@@ -47,14 +47,14 @@ Partial Public Class Enhanced
             ' to tell scientists from engineers.
             Case "Wissenschaftler"
                 Label_Personal.Text = Form1.Übersetzung("STR_SCIENTISTS").ToUpper & ":"
-                int_XY = 8
+                SeitenIndex = 8
                 TabPersonalAnzeigen()
             Case "Ingenieure"
                 Label_Personal.Text = Form1.Übersetzung("STR_ENGINEERS").ToUpper & ":"
-                int_XY = 8
+                SeitenIndex = 8
                 TabPersonalAnzeigen()
         End Select
-        TabControlBasisAuflistung.TabPages.Add(TPage(int_XY))
+        TabControlBasisAuflistung.TabPages.Add(TPage(SeitenIndex))
     End Sub
 
 
@@ -283,14 +283,14 @@ Partial Public Class Enhanced
             ' The first matching ruleset wins. If nothing matches, the earlier maximum stays.
             For i = 0 To Form1.Rulesets.Length - 1
                 If Form1.Rulesets(i).Name = SpielstandEnhanced.basis(BasisIndex).Schiffe(RaumschiffIndex).craftweapons(0).Type AndAlso _
-                Form1.Rulesets(i).XCOM_Version = SpielstandEnhanced.int_XCOM1_Version Then
+                Form1.Rulesets(i).XCOM_Version = SpielstandEnhanced.int_XCOM_Version Then
                     CustomUpDownCraftAmmo1.Maximum = Form1.Rulesets(i).Value
                     Exit For
                 End If
             Next
             For i = 0 To Form1.Rulesets.Length - 1
                 If Form1.Rulesets(i).Name = SpielstandEnhanced.basis(BasisIndex).Schiffe(RaumschiffIndex).craftweapons(1).Type AndAlso _
-                    Form1.Rulesets(i).XCOM_Version = SpielstandEnhanced.int_XCOM1_Version Then
+                    Form1.Rulesets(i).XCOM_Version = SpielstandEnhanced.int_XCOM_Version Then
                     CustomUpDownCraftAmmo2.Maximum = Form1.Rulesets(i).Value
                     Exit For
                 End If

@@ -193,11 +193,11 @@ Partial Public Class Form1
                     ' The comparison ignores case and also matches quoted names. An xcom1 or xcom2
                     ' entry only sets the version number and is not added to the mod list.
                     If Wert.ToLower.StartsWith("xcom1") Or Wert.ToLower.StartsWith("""xcom1") Or Wert.ToLower = "xcom1ruleset" Then
-                        Spielstand.int_XCOM1_Version = 1
-                        Enhanced.SpielstandEnhanced.int_XCOM1_Version = 1
+                        Spielstand.int_XCOM_Version = 1
+                        Enhanced.SpielstandEnhanced.int_XCOM_Version = 1
                     ElseIf Wert.ToLower.StartsWith("xcom2") Or Wert.ToLower.StartsWith("""xcom2") Then
-                        Spielstand.int_XCOM1_Version = 2
-                        Enhanced.SpielstandEnhanced.int_XCOM1_Version = 2
+                        Spielstand.int_XCOM_Version = 2
+                        Enhanced.SpielstandEnhanced.int_XCOM_Version = 2
                     Else
                         Spielstand.Auflistung_Mods.Add(Wert)
                         Enhanced.SpielstandEnhanced.Auflistung_Mods.Add(Wert)

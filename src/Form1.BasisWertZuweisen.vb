@@ -20,7 +20,7 @@ Partial Public Class Form1
         ' must be non-null before any call. An empty basis yields -1 here, and the next line then
         ' throws.
         Dim Last_Index_Base As Integer = Spielstand.basis.Length - 1
-        Dim Last_Index_Vehicle As Integer = Spielstand.basis(Last_Index_Base).Schiffe.Length - 1
+        Dim Last_Index_Craft As Integer = Spielstand.basis(Last_Index_Base).Schiffe.Length - 1
         Dim Last_Index_Soldier As Integer = Spielstand.basis(Last_Index_Base).Soldaten.Length - 1
         Dim Last_Index_Facilities As Integer = Spielstand.basis(Last_Index_Base).Gebäude.Length - 1
         Dim Last_Index_Transfers As Integer = Spielstand.basis(Last_Index_Base).Transfers.Length - 1
@@ -55,31 +55,31 @@ Partial Public Class Form1
             Case "CRAFT_ID"
                 ' The craft cases share one craft index taken at the top. Only craft items and
                 ' vehicles append a sub-entry of their own first.
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).ID = CInt(Wert)
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).ID = CInt(Wert)
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).ID = CInt(Wert)
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).ID = CInt(Wert)
 
             Case "CRAFT_FUEL"
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).Fuel = CInt(Wert)
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).Fuel = CInt(Wert)
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).Fuel = CInt(Wert)
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).Fuel = CInt(Wert)
 
             Case "CRAFT_DAMAGE"
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).Damage = CInt(Wert)
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).Damage = CInt(Wert)
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).Damage = CInt(Wert)
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).Damage = CInt(Wert)
 
             Case "CRAFT_TYPE"
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).Type = Wert
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).Type = Wert
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).Type = Wert
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).Type = Wert
 
             Case "CRAFT_STATUS"
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).Status = Wert
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).Status = Wert
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).Status = Wert
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).Status = Wert
 
             Case "CRAFT_ITEMS"
                 ' A new craft-item entry is appended first, so that Length - 1 on the next line
                 ' points at it. The index has to be read after this call, not with the indexes at
                 ' the top of the method.
                 Neue_Basis_Unterkategorie_instanzieren("CRAFTITEMS")
-                Dim Last_Index_CraftItems As Integer = Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftitems.Length - 1
+                Dim Last_Index_CraftItems As Integer = Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftitems.Length - 1
                 ' Wert has the form "name: count". The count starts two characters after the
                 ' colon, which skips the colon and one space. For example, "item: 4" gives 4 here
                 ' and "item" on the name line below.
@@ -88,43 +88,43 @@ Partial Public Class Form1
                 ' count, the entry has already been appended and keeps its default fields. Without
                 ' a colon, IndexOf returns -1 and Substring(0, -1) for the name throws
                 ' ArgumentOutOfRangeException, unless the count conversion already failed.
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftitems(Last_Index_CraftItems).Anzahl = CInt(Wert_Exact)
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftitems(Last_Index_CraftItems).Anzahl = CInt(Wert_Exact)
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftitems(Last_Index_CraftItems).Anzahl = CInt(Wert_Exact)
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftitems(Last_Index_CraftItems).Anzahl = CInt(Wert_Exact)
                 Wert_Exact = Wert.Substring(0, Wert.IndexOf(":"))
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftitems(Last_Index_CraftItems).Name = Wert_Exact
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftitems(Last_Index_CraftItems).Name = Wert_Exact
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftitems(Last_Index_CraftItems).Name = Wert_Exact
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftitems(Last_Index_CraftItems).Name = Wert_Exact
 
             Case "CRAFT_VEHICLE"
                 Neue_Basis_Unterkategorie_instanzieren("CRAFTVEHICLE")
-                Dim Last_Index_CraftVehicle As Integer = Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftvehicle.Length - 1
+                Dim Last_Index_CraftVehicle As Integer = Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftvehicle.Length - 1
                 ' Only the text after ": " is kept as the vehicle type; the part before the colon
                 ' is discarded.
                 Dim Wert_Exact As String = Wert.Substring(Wert.IndexOf(":") + 2)
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftvehicle(Last_Index_CraftVehicle).Type = Wert_Exact
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftvehicle(Last_Index_CraftVehicle).Type = Wert_Exact
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftvehicle(Last_Index_CraftVehicle).Type = Wert_Exact
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftvehicle(Last_Index_CraftVehicle).Type = Wert_Exact
 
             Case "CRAFT_WEAPON_TYPE"
                 ' No weapon slot is appended here, so the caller must add it beforehand. Type,
                 ' ammo and rearming all write to the last slot, so a slot's values must all arrive
                 ' before the next slot is added.
-                Dim Last_Index_CraftWeapons As Integer = Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftweapons.Length - 1
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftweapons(Last_Index_CraftWeapons).Type = Wert
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftweapons(Last_Index_CraftWeapons).Type = Wert
+                Dim Last_Index_CraftWeapons As Integer = Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftweapons.Length - 1
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftweapons(Last_Index_CraftWeapons).Type = Wert
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftweapons(Last_Index_CraftWeapons).Type = Wert
                 ' HasWeapon is only ever set here, from the type value. Ammo or rearming values on
                 ' their own leave it unchanged, and nothing in this method sets it back to False.
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).HasWeapon = True
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).HasWeapon = True
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).HasWeapon = True
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).HasWeapon = True
 
             Case "CRAFT_WEAPON_AMMO"
-                Dim Last_Index_CraftWeapons As Integer = Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftweapons.Length - 1
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftweapons(Last_Index_CraftWeapons).Ammo = CInt(Wert)
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftweapons(Last_Index_CraftWeapons).Ammo = CInt(Wert)
+                Dim Last_Index_CraftWeapons As Integer = Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftweapons.Length - 1
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftweapons(Last_Index_CraftWeapons).Ammo = CInt(Wert)
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftweapons(Last_Index_CraftWeapons).Ammo = CInt(Wert)
 
             Case "CRAFT_WEAPON_REARMING"
-                Dim Last_Index_CraftWeapons As Integer = Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftweapons.Length - 1
+                Dim Last_Index_CraftWeapons As Integer = Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftweapons.Length - 1
                 ' Rearming is stored as the raw text, unlike ammo, which goes through CInt.
-                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftweapons(Last_Index_CraftWeapons).rearming = Wert
-                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Vehicle).craftweapons(Last_Index_CraftWeapons).rearming = Wert
+                Spielstand.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftweapons(Last_Index_CraftWeapons).rearming = Wert
+                Enhanced.SpielstandEnhanced.basis(Last_Index_Base).Schiffe(Last_Index_Craft).craftweapons(Last_Index_CraftWeapons).rearming = Wert
 
             Case "SOLDIER_ID"
                 Spielstand.basis(Last_Index_Base).Soldaten(Last_Index_Soldier).ID = CInt(Wert)

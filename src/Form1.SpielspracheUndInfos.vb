@@ -28,31 +28,31 @@ Partial Public Class Form1
         Dim Dateipfad As String = ""
         Dim Dateipfad_Settings As String = ""
 
-        If Spielstand.int_XCOM1_Version = 1 Then
+        If Spielstand.int_XCOM_Version = 1 Then
             Dateipfad = Path.Combine(My.Settings.Path_GameLanguage_XCOM1, My.Settings.Game_Language_XCOM1 & ".yml")
             Dateipfad_Settings = Path.Combine(My.Settings.Path_GameLanguage_Settings, My.Settings.Game_Language_XCOM1 & ".yml")
-        ElseIf Spielstand.int_XCOM1_Version = 2 Then
+        ElseIf Spielstand.int_XCOM_Version = 2 Then
             Dateipfad = Path.Combine(My.Settings.Path_GameLanguage_XCOM2, My.Settings.Game_Language_XCOM2 & ".yml")
             Dateipfad_Settings = Path.Combine(My.Settings.Path_GameLanguage_Settings, My.Settings.Game_Language_XCOM2 & ".yml")
         Else
-            Case_else_meldung("Sprachdatei_einlesen; Spielstand.XCOM1_or_XCOM2: " & Spielstand.int_XCOM1_Version)
+            Case_else_meldung("Sprachdatei_einlesen; Spielstand.XCOM1_or_XCOM2: " & Spielstand.int_XCOM_Version)
             Return False
         End If
 
         ' Both files must exist, otherwise nothing is read and the old content stays as it was.
         If File.Exists(Dateipfad) And File.Exists(Dateipfad_Settings) Then
-            Dim p As Encoding = GetCurrentEncoding(Dateipfad)
+            Dim Kodierung As Encoding = GetCurrentEncoding(Dateipfad)
             Try
 
-                Using reader As New StreamReader(Dateipfad, p)
+                Using reader As New StreamReader(Dateipfad, Kodierung)
                     Dateiinhalt_GameLanguage = reader.ReadToEnd
                     reader.Close()
                 End Using
 
 
-                p = GetCurrentEncoding(Dateipfad_Settings)
+                Kodierung = GetCurrentEncoding(Dateipfad_Settings)
 
-                Using reader As New StreamReader(Dateipfad_Settings, p)
+                Using reader As New StreamReader(Dateipfad_Settings, Kodierung)
                     ' Appended, not replaced, so lookups see the game strings followed by the
                     ' settings strings.
                     Dateiinhalt_GameLanguage += reader.ReadToEnd
@@ -184,7 +184,7 @@ Partial Public Class Form1
                 Enhanced.DataGrid_general.Item(0, 3).Value = Übersetzung("STR_NO")
             End If
 
-            If Spielstand.int_XCOM1_Version = 1 Then
+            If Spielstand.int_XCOM_Version = 1 Then
                 ' A picture file set in the settings is used when it exists; otherwise the
                 ' embedded screenshot is shown.
                 If My.Computer.FileSystem.FileExists(My.Settings.Path_Image_XCOM1) = True Then
@@ -194,7 +194,7 @@ Partial Public Class Form1
                     PictureBox_Info.Image = My.Resources.Pic_XCOM1_SCREENSHOT
                     Enhanced.PictureBox_Info.Image = My.Resources.Pic_XCOM1_SCREENSHOT
                 End If
-            ElseIf Spielstand.int_XCOM1_Version = 2 Then
+            ElseIf Spielstand.int_XCOM_Version = 2 Then
                 If My.Computer.FileSystem.FileExists(My.Settings.Path_Image_XCOM2) = True Then
                     PictureBox_Info.ImageLocation = My.Settings.Path_Image_XCOM2
                     Enhanced.PictureBox_Info.ImageLocation = My.Settings.Path_Image_XCOM2

@@ -211,12 +211,12 @@ Partial Public Class Form1
         Enhanced.LabelTransfersDeliveryTime.Text = Sprache.DELIVERYTIME & ":"
         Enhanced.Label_Gebäude_Buildtime.Text = Sprache.BUILDTIME & ":"
         ' Spielstand must be set before this call, because these texts depend on
-        ' int_XCOM1_Version.
+        ' int_XCOM_Version.
         SpracheNachLadenAnwenden()
     End Sub
     Private Sub SpracheNachLadenAnwenden()
         '*****MAINFORM*****
-        If Spielstand.int_XCOM1_Version = 2 Then
+        If Spielstand.int_XCOM_Version = 2 Then
             CheckBox_Option_Soldaten_trainieren.Text = Sprache.SetAllAquanautsStatsTo
             Enhanced.TabPage_Soldiers.Text = Sprache.Aquanauts
         Else
@@ -396,9 +396,9 @@ Partial Public Class Form1
                     .LastWrite &= yaml.LastWriteTime.Minute.ToString
                 End If
                 Enhanced.SpielstandEnhanced.LastWrite = Spielstand.LastWrite
-                'int_XCOM1_Version ermitteln
+                'int_XCOM_Version ermitteln
                 '--------------------------
-                If Spielstand.int_XCOM1_Version = 0 Then
+                If Spielstand.int_XCOM_Version = 0 Then
                     ' Version 0 means the savegame type could not be detected. Reading then counts
                     ' as failed even though all lines were processed.
                     MessageBox.Show(Sprache.CantDetermine, Sprache.CaptionError, MessageBoxButtons.OK, MessageBoxIcon.Error)

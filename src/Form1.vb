@@ -258,17 +258,17 @@ Partial Public Class Form1
     ''' Foo.
     ''' </summary>
     Function Übersetzung(ByVal Wert As String) As String
-        Dim A As New TextBox
+        Dim Textfeld As New TextBox
         If Dateiinhalt_GameLanguage.Contains(Wert & ": " & Chr(34)) Then
-            A.Text = Dateiinhalt_GameLanguage.Substring(Dateiinhalt_GameLanguage.IndexOf(Wert & ": " & Chr(34)) + Wert.Length + 3)
+            Textfeld.Text = Dateiinhalt_GameLanguage.Substring(Dateiinhalt_GameLanguage.IndexOf(Wert & ": " & Chr(34)) + Wert.Length + 3)
             ' The TextBox only splits the rest of the file into lines so that the value ends at
             ' the line break.
-            A.Text = A.Lines(0)
+            Textfeld.Text = Textfeld.Lines(0)
             ' Without a closing quote on the line, the whole rest of the line is returned.
-            If A.Text.Contains(Chr(34)) Then
-                A.Text = A.Text.Substring(0, A.Text.IndexOf(Chr(34)))
+            If Textfeld.Text.Contains(Chr(34)) Then
+                Textfeld.Text = Textfeld.Text.Substring(0, Textfeld.Text.IndexOf(Chr(34)))
             End If
-            Return A.Text
+            Return Textfeld.Text
         ElseIf Wert.ToUpper = "ENGINEERS" Then   'Bullshitübersetzung abfangen
             Return Übersetzung("STR_ENGINEERS")
         ElseIf Wert.ToLower = "scientists" Then   'Bullshitübersetzung abfangen
@@ -625,7 +625,7 @@ Partial Public Class Form1
     ''' The ruleset entry of that category and name for the savegame's version.
     ''' </summary>
     Private Function RulesetFinden(ByVal Kategorie As String, ByVal Name As String) As Klasse_Ruleset
-        Return Rulesets.FirstOrDefault(Function(R) R.Kategorie = Kategorie AndAlso R.Name = Name AndAlso R.XCOM_Version = Enhanced.SpielstandEnhanced.int_XCOM1_Version)
+        Return Rulesets.FirstOrDefault(Function(R) R.Kategorie = Kategorie AndAlso R.Name = Name AndAlso R.XCOM_Version = Enhanced.SpielstandEnhanced.int_XCOM_Version)
     End Function
 
     ''' <summary>

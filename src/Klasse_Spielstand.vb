@@ -44,7 +44,7 @@ Public Class Klasse_Spielstand
     Public int_Zeit_Hour As Integer = Nothing           'Stunde
     Public int_Zeit_Minute As Integer = Nothing         'Minute
     Public int_Zeit_Sekunde As Integer = Nothing        'Sekunde
-    Public int_XCOM1_Version As Integer = Nothing       '0-Savegame von UFO 1 / 1-Savegame von TFTD
+    Public int_XCOM_Version As Integer = Nothing       '1-Savegame von UFO 1 / 2-Savegame von TFTD
 
     Public Aktuelle_Mission As String = String.Empty
     Public LastWrite As String = String.Empty

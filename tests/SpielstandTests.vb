@@ -9,7 +9,7 @@ Public Class SpielstandTests
                   Dim F = Fenster.Form1
                   Dim S = F.Spielstand
                   Assert.True(F.Savefile_eingelesen)
-                  Assert.Equal(1, S.int_XCOM1_Version)
+                  Assert.Equal(1, S.int_XCOM_Version)
                   Assert.Equal("Sample campaign", S.Name_Save_Inner_String)
                   Assert.Equal(4237000, S.Geld_zur_Verfügung)
                   Assert.Equal({"Alpha Base", "Beta Base"}, S.basis.Select(Function(B) B.Name))
@@ -47,7 +47,7 @@ Public Class SpielstandTests
                   ProgrammStarten()
                   Assert.Empty(Meldungen(Sub() Laden("xcom2.sav")))
                   Dim F = Fenster.Form1
-                  Assert.Equal(2, F.Spielstand.int_XCOM1_Version)
+                  Assert.Equal(2, F.Spielstand.int_XCOM_Version)
                   Assert.Equal("Set all aquanautstats to", F.CheckBox_Option_Soldaten_trainieren.Text)
                   Assert.Equal("Aquanauts", Fenster.Enhanced.TabPage_Soldiers.Text)
                   Assert.Equal("Geoscape: 20. Feb 2040, 13:45 [IRONMAN]", F.DataGrid_general(0, 0).Value)
