@@ -17,7 +17,6 @@ Partial Public Class Enhanced
         ' All designer tab pages are kept in TPage so they can be shown one at a time later. Index
         ' 0 is the general page.
         For index As Integer = 0 To Me.TabControlBasisAuflistung.TabCount - 1
-            Me.TPage(index) = New TabPage
             Me.TPage(index) = Me.TabControlBasisAuflistung.TabPages.Item(index)
         Next
 
@@ -338,10 +337,7 @@ Partial Public Class Enhanced
     End Sub
 
     Private Sub TreeView1_AfterSelect(sender As Object, e As TreeViewEventArgs) Handles TreeView1.AfterSelect
-        Dim Testing As String
         Me.TabControlBasisAuflistung.Enabled = True
-
-        Testing = Me.TreeView1.SelectedNode.Name
 
         Me.BasisIndex = -1
         Me.SubIndex = -1

@@ -25,7 +25,6 @@ Partial Public Class Form1
     Private Sub AUSWERTUNG_SAVEFILE(Text As String, ZeilenIndex As Integer)
 
         Dim Schalter_Case_else As Boolean = False
-        Dim tmp_Text As String = String.Empty
 
         Dim Wert As String = String.Empty
 

@@ -1,6 +1,3 @@
-Imports System.Runtime.InteropServices
-Imports Microsoft.Win32
-
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -1,8 +1,5 @@
 Option Explicit On
 
-Imports System
-Imports System.IO
-Imports System.Security.Permissions
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 

@@ -121,16 +121,6 @@ Partial Public Class Form1
             Else
                 Zeit_Spiel += Spielstand.int_Zeit_Minute.ToString
             End If
-            Dim Zeit As String
-            Zeit = Übersetzung("STR_GEOSCAPE") & ": " & Zeit_Spiel
-            If Spielstand.Battlescape = True Then
-                Zeit = Übersetzung("STR_BATTLESCAPE") & ": " & Übersetzung(Spielstand.Aktuelle_Mission) & ", " & Übersetzung("STR_TURN") & Spielstand.Battlescape_Zug
-            End If
-
-            If Spielstand.Ironman = True Then
-                Zeit += " [" & Übersetzung(Sprache.IRONMAN) & "]"
-            End If
-
             If Spielstand.Battlescape = True Then
                 If Spielstand.Ironman = True Then
                     DataGrid_general.Item(0, 0).Value = Übersetzung("STR_BATTLESCAPE") & ": " & Übersetzung(Spielstand.Aktuelle_Mission) & ", " & Übersetzung("STR_TURN") & Spielstand.Battlescape_Zug & " [IRONMAN]"

@@ -1,7 +1,3 @@
-Imports System.Runtime.InteropServices.Marshal
-Imports System.Runtime.InteropServices
-Imports Microsoft.VisualBasic.ApplicationServices
-Imports VB = Microsoft.VisualBasic
 Imports System.IO
 Imports System.Text
 

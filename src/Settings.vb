@@ -28,8 +28,7 @@ Public Class Settings
 
         ' If the language file cannot be created, End stops the whole application, not just this
         ' window.
-        Dim success = Splash.CreateLanguageFile
-        If success = False Then
+        If Splash.CreateLanguageFile = False Then
             End
         End If
 
@@ -102,14 +101,12 @@ Public Class Settings
                 Dim NewDirectory As New DirectoryInfo(My.Settings.Path_GuiLanguage)
                 ComboBox_GuiLanguage.Items.Clear()
 
-                Dim Counter As Integer = 0
                 ' Only files with the .lng extension, compared in lower case, become entries. The
                 ' file name without its extension is the value saved as Gui_Language.
                 For Each File As FileInfo In NewDirectory.GetFiles()
                     If Path.GetExtension(File.ToString).ToLower = ".lng" Then
                         ComboBox_GuiLanguage.Items.Add(Path.GetFileNameWithoutExtension(File.ToString))
                     End If
-                    Counter += 1
                 Next File
 
 
@@ -117,7 +114,6 @@ Public Class Settings
 
                 ComboBox_XCOM1Language.Items.Clear()
                 Dim NewDirectory As New DirectoryInfo(My.Settings.Path_GameLanguage_XCOM1)
-                Dim Counter As Integer = 0
                 For Each File As FileInfo In NewDirectory.GetFiles()
                     If Path.GetExtension(File.ToString).ToLower = ".yml" Then
                         Dim info As FileInfo = New FileInfo(Path.Combine(My.Settings.Path_GameLanguage_XCOM1, File.ToString))
@@ -126,13 +122,11 @@ Public Class Settings
                             ComboBox_XCOM1Language.Items.Add(Path.GetFileNameWithoutExtension(File.ToString))
                         End If
                     End If
-                    Counter += 1
                 Next File
 
             Case 2 'XCOM 2
                 ComboBox_XCOM2Language.Items.Clear()
                 Dim NewDirectory As New DirectoryInfo(My.Settings.Path_GameLanguage_XCOM2)
-                Dim Counter As Integer = 0
                 For Each File As FileInfo In NewDirectory.GetFiles()
                     If Path.GetExtension(File.ToString).ToLower = ".yml" Then
                         Dim info As FileInfo = New FileInfo(Path.Combine(My.Settings.Path_GameLanguage_XCOM2, File.ToString))
@@ -141,7 +135,6 @@ Public Class Settings
                             ComboBox_XCOM2Language.Items.Add(Path.GetFileNameWithoutExtension(File.ToString))
                         End If
                     End If
-                    Counter += 1
                 Next File
         End Select
     End Sub
@@ -267,8 +260,7 @@ Public Class Settings
     Private Sub Settings_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         ' The checks run in a fixed order and show one prompt per close attempt. OK cancels
         ' closing so the user can fix the setting, and Cancel ends the application.
-        Dim success As Boolean = Splash.File_Exists("OPENXCOMPATH", String.Empty)
-        If success = False Then
+        If Splash.File_Exists("OPENXCOMPATH", String.Empty) = False Then
             datagridview_openxcom.Item(0, 0).Value = ""
             Dim result = MessageBox.Show(Form1.Sprache.SelectOpenXCOMexe, Form1.Sprache.OXCOMPathNeeded, MessageBoxButtons.OKCancel, MessageBoxIcon.Information)
             If result = DialogResult.OK Then
