@@ -4,10 +4,6 @@ Imports System.Text
 Partial Public Class Enhanced
     Inherits System.Windows.Forms.Form
 
-#Region "Allgemeine Variablen"
-
-#End Region
-
 #Region "Menüleiste"
 
     Private Sub TS_SaveAs_Click(sender As Object, e As EventArgs) Handles TS_SaveAs.Click
@@ -201,7 +197,7 @@ Partial Public Class Enhanced
 
 #End Region
 
-#Region "Minus zwei Linie bei Hinzufügen einer Zeile anpassen"
+#Region "Zeilenindex bei Hinzufügen einer Zeile anpassen"
     ''' <summary>
     ''' Shifts every stored line index that lies strictly after Index by hinzugefügteZeilen, so the
     ''' model keeps pointing at the same text after lines are inserted into

@@ -420,47 +420,7 @@ Partial Public Class Form1
 
 #End Region
 #End Region
-
-
-#Region "AUSWERTUNG_BASISDATEN"
-
 #End Region
-
-
-#Region "Auswerten von BASEDATEN - UNTERKATEGORIEN"
-
-
-#Region "AUSWERTUNG_BASISDATEN_UNTERKATEGORIE"
-
-
-#End Region
-
-
-#Region "AUSWERTUNG_BASISDATEN_UNTERKATEGORIE2"
-
-#End Region
-
-
-#Region "AUSWERTUNG_BASISDATEN_UNTERKATEGORIE3"
-
-#End Region
-
-
-
-#End Region
-
-
-#Region "AUSWERTUNG_BASISDATEN_UNTERKATEGORIE2-Hilfsfunktionen"
-
-
-#End Region
-
-#End Region
-
-#Region "Auflistung vom Spielstand"
-
-#End Region
-
 #End Region
 
 
