@@ -1,4 +1,3 @@
-Imports System.IO
 Imports System.Reflection
 Imports System.Resources
 Partial Public Class Enhanced
@@ -99,11 +98,10 @@ Partial Public Class Enhanced
             'Quelle: http://support.tigerbyte.net/index.php?/knowledgebase/article/1589/how-to-load-images-from-resources-into-picture-boxes-or-other-image-controls
             Using reader As New ResourceReader(Assembly.GetExecutingAssembly().GetManifestResourceStream(rm.BaseName + ".resources"))
                 Dim enumerator As IDictionaryEnumerator = reader.GetEnumerator()
-                Dim filename As String = Path.GetFileNameWithoutExtension(Bildbezeichnung)
 
                 ' Every resource is scanned in order until the first key that equals the name.
                 While enumerator.MoveNext()
-                    If enumerator.Key.ToString() = filename Then
+                    If enumerator.Key.ToString() = Bildbezeichnung Then
                         PictureBox_Soldier.Image = DirectCast(enumerator.Value, Bitmap)
                         Exit While
                     End If

@@ -5,10 +5,7 @@ Imports System.Text
 ''' unset index cannot be told apart from index 0.
 ''' </summary>
 Public Class Klasse_Spielstand
-    ''' <summary>
-    ''' As New Integer gives 0, the same as a plain Integer field.
-    ''' </summary>
-    Public Geld_zur_Verfügung As New Integer          'Geld
+    Public Geld_zur_Verfügung As Integer = 0          'Geld
     Public Name_Save_Inner_String As String = String.Empty    'InterneNamen des Spiels
     Public Version As String = String.Empty            'Version des Spiels
     Public Build As String = String.Empty                  'Build des Spiels
